@@ -1,0 +1,287 @@
+Imports System.Drawing.Drawing2D
+Imports System.Data.OleDb
+Imports System.Text
+
+
+Partial Public Class Browser
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Lists verses from minVerseID to maxVerseID, wrapping the KJV and pinyin text into rows. Only
+    ''' the first row of a verse carries the verse label; continuation rows leave it blank.
+    ''' </summary>
+    Private Sub showKJV_PY(ByVal minVerseID As String, ByVal maxVerseID As String)
+
+        Dim cmd As New OleDbCommand
+        Dim param As New OleDbParameter
+        Dim nRowSelectIndex As Integer
+
+        Dim intSpacePosition1, intRowIntArray, intRowStrArray As Integer
+        Dim cn, strQuery, strToDo As String
+        Dim i, j, k As Integer
+        Dim nTime, nTotalSuperString As Decimal
+        Dim foundSuperFlag, foundBMLines As Integer
+        Dim strArrayKJV() As String
+        Dim strArrayPY() As String
+        Dim tbh, tbhPY As String
+        Dim strArray() As String
+        Dim strArrayPY2 As String
+        Dim strValue As String
+        Dim strKJVTranfer As String
+        Dim rowCount As Integer
+        Dim enc As Encoding = Encoding.Unicode
+
+        strValue = " "
+        Dim chapNbr As Integer = 0
+        foundSuperFlag = 0
+        ReDim strArrayPY(0)
+
+        strArrayPY(0) = ""
+        ReDim strArray(0)
+        strArray(0) = ""
+
+        ' VerseID is compared as text, so the range follows book, chapter and verse order only
+        ' while every ID has the same zero-padded width.
+        strQuery = "SELECT VerseID, Verse, VerseS, VersePY, KJV FROM CUVPY WHERE VerseID>= ? AND VerseID <= ? ORDER BY VerseID"
+        ' - - - - - - - - - - - - - - - - - - - - - - 
+
+        Dim objComm As New OleDbCommand(strQuery)
+        ' OLE DB binds ? placeholders by position, not by name, so the minimum must be added
+        ' before the maximum. A Nothing value is bound as an empty string.
+        objComm.Parameters.AddWithValue("minVerseID", If(minVerseID, ""))
+        objComm.Parameters.AddWithValue("maxVerseID", If(maxVerseID, ""))
+        Dim objConn As New OleDbConnection(DBTier.connectionString)
+        Dim objReader As OleDbDataReader
+
+        objConn.Open()
+        objComm.Connection = objConn
+        objReader = objComm.ExecuteReader( _
+            CommandBehavior.SingleResult)
+
+        'load data - source title        
+        'Listview
+        'always clear the listview prior to filling it
+        Me.lvwKJVCUVpy.Items.Clear()
+        Me.lvwKJVCUVpy.LabelWrap = True
+        Me.lvwKJVCUVpy.FullRowSelect = True
+
+        ListViewMakeColumnHeaders( _
+                        lvwKJVCUVpy, _
+                        "Verse", 50, HorizontalAlignment.Center, _
+                        "KJV", 375, HorizontalAlignment.Left, _
+                        "PinYin", 375, HorizontalAlignment.Left)
+
+
+        Do While objReader.Read
+
+            rowCount = 0
+            intRowIntArray = 0
+            intRowStrArray = 0
+
+            foundSuperFlag = 0
+            ' chapNbr counts rows read and starts at 1 on each call, so the label is the verse's
+            ' position in this range, not a number from the database.
+            chapNbr += 1
+
+            Dim StrVerseID As String
+            Dim strVerse As String
+            Dim strVerseS As String
+            Dim strVersePY As String
+            Dim strKJV As String
+
+            ' A cfontSimpFlag of 0 picks the Verse column; any other value picks VerseS.
+            If DBTier.cfontSimpFlag = 0 Then
+                strVerse = objReader.GetString(1)
+            Else
+                strVerse = objReader.GetString(2)
+            End If
+            ' GetString throws on a NULL column, so every row needs VersePY and KJV filled.
+            strVersePY = objReader.GetString(3)
+            strKJV = objReader.GetString(4)
+
+            strValue = " "
+            ' strArray receives the pinyin rows and intRowStrArray counts them; the KJV pass below
+            ' uses strArrayPY and intRowIntArray instead. Text with no space skips the loop and
+            ' becomes a single row.
+            i = InStr(1, strVersePY, strValue, Microsoft.VisualBasic.CompareMethod.Text) ' initializing the starting value is equal to 1
+            strToDo = ""
+            While i > 0      ' test if there are spaces, while the condition is still true
+                If i > 0 Then
+                    strToDo = Mid(strVersePY, 1, i - 1)  ' count the word
+                End If
+
+                'first control the length of the word -----------------------------------------------
+                Dim grfx As Graphics
+                Dim szText As SizeF
+                Dim sgfxFont As New Font("Arial", 9.75)
+
+                grfx = Me.CreateGraphics()
+                szText = Nothing
+                ' Each prefix up to the current space is measured. The cut happens only once the
+                ' prefix is wider than 320, so a cut row keeps the word that pushed it over.
+                szText = grfx.MeasureString(strToDo, sgfxFont)
+
+                If szText.Width > 320 Then
+
+                    rowCount += 1
+                    foundSuperFlag = 1
+
+                    tbhPY = "   " + CStr(chapNbr)
+                    If rowCount = 1 Then
+                        ' ReDim Preserve sizes the array to exactly this index, so rows left over
+                        ' from the previous verse are dropped as the counter restarts at 0.
+                        ReDim Preserve strArray(intRowStrArray)
+                        strArray(intRowStrArray) = strToDo
+                        intRowStrArray = intRowStrArray + 1
+                    Else
+
+                        ReDim Preserve strArray(intRowStrArray)
+                        strArray(intRowStrArray) = strToDo
+                        intRowStrArray = intRowStrArray + 1
+                    End If
+
+                    ' Keeps the text after the space. For "In the beginning God" (length 20) cut
+                    ' at i = 17, Mid(s, 18, 3) gives "God".
+                    strArrayPY2 = Mid(strVersePY, i + 1, Len(strVersePY) - i)
+                    strVersePY = strArrayPY2
+                    ' With i at 0, the next search starts at position 1 of the shortened text.
+                    i = 0
+                End If
+                grfx.Dispose()
+
+                i = InStr(i + 1, strVersePY, strValue, Microsoft.VisualBasic.CompareMethod.Text)
+
+            End While
+
+            ' - - - - - - - - - - - - - - - - - - -  
+
+            If foundSuperFlag = 1 Then
+                ' Text after the last space is never measured, so it is always appended as the
+                ' final row, whatever its width.
+                ReDim Preserve strArray(intRowStrArray)
+                strArray(intRowStrArray) = strVersePY
+                intRowStrArray = intRowStrArray + 1
+            Else
+                tbhPY = "   " + CStr(chapNbr)
+                ReDim Preserve strArray(intRowStrArray)
+                strArray(intRowStrArray) = strVersePY
+                intRowStrArray = intRowStrArray + 1
+            End If
+
+            '************************************************************************************
+            ' Begin KJV String processing
+
+            strValue = " "
+            ' Same wrapping as the pinyin pass, filling strArrayPY with the KJV rows.
+            i = InStr(1, strKJV, strValue, Microsoft.VisualBasic.CompareMethod.Text) ' initializing the starting value is equal to 1
+            strToDo = ""
+            While i > 0      ' test if there are spaces, while the condition is still true
+                If i > 0 Then
+                    strToDo = Mid(strKJV, 1, i - 1)  ' count the word
+                End If
+
+                'first control the length of the word -----------------------------------------------
+                Dim grfx As Graphics
+                Dim szText As SizeF
+                Dim sgfxFont As New Font("Arial", 9.75)
+
+                grfx = Me.CreateGraphics()
+                szText = Nothing
+                szText = grfx.MeasureString(strToDo, sgfxFont)
+
+                If szText.Width > 320 Then
+
+                    rowCount += 1
+                    foundSuperFlag = 1
+
+                    tbhPY = "   " + CStr(chapNbr)
+                    If rowCount = 1 Then
+                        ReDim Preserve strArrayPY(intRowIntArray)
+                        strArrayPY(intRowIntArray) = strToDo
+                        intRowIntArray = intRowIntArray + 1
+                    Else
+
+                        ReDim Preserve strArrayPY(intRowIntArray)
+                        strArrayPY(intRowIntArray) = strToDo
+                        intRowIntArray = intRowIntArray + 1
+                    End If
+
+                    strArrayPY2 = Mid(strKJV, i + 1, Len(strKJV) - i)
+                    strKJV = strArrayPY2
+                    i = 0
+                End If
+                grfx.Dispose()
+
+                i = InStr(i + 1, strKJV, strValue, Microsoft.VisualBasic.CompareMethod.Text)
+
+            End While
+
+            ' - - - - - - - - - - - - - - - - - - -  
+
+            If foundSuperFlag = 1 Then
+                ReDim Preserve strArrayPY(intRowIntArray)
+                strArrayPY(intRowIntArray) = strKJV
+                intRowIntArray = intRowIntArray + 1
+            Else
+                tbhPY = "   " + CStr(chapNbr)
+                ReDim Preserve strArrayPY(intRowIntArray)
+                strArrayPY(intRowIntArray) = strKJV
+                intRowIntArray = intRowIntArray + 1
+            End If
+
+            ' The counts become last indexes. With 3 KJV rows and 2 pinyin rows, rows 0 and 1 show
+            ' both texts and row 2 shows KJV with an empty pinyin cell.
+            intRowIntArray = intRowIntArray - 1
+            intRowStrArray = intRowStrArray - 1
+
+            If intRowIntArray >= intRowStrArray Then
+
+                For i = 0 To intRowStrArray
+                    If i = 0 Then
+                        tbhPY = "   " + CStr(chapNbr)
+                        ' Cells go in column order: Verse, KJV, PinYin.
+                        ListViewMakeRow( _
+                                  lvwKJVCUVpy, _
+                                  tbhPY, strArrayPY(i), strArray(i))
+
+                    Else
+                        ListViewMakeRow( _
+                        lvwKJVCUVpy, _
+                        "", strArrayPY(i), strArray(i))
+
+                    End If
+                Next i
+
+                For i = intRowStrArray + 1 To intRowIntArray
+                    ListViewMakeRow( _
+                               lvwKJVCUVpy, _
+                               "", strArrayPY(i), "")
+                Next
+
+            Else
+                For i = 0 To intRowIntArray
+
+                    If i = 0 Then
+                        tbhPY = "   " + CStr(chapNbr)
+                        ListViewMakeRow( _
+                                  lvwKJVCUVpy, _
+                                  tbhPY, strArrayPY(i), strArray(i))
+                    Else
+                        ListViewMakeRow( _
+                            lvwKJVCUVpy, _
+                            "", strArrayPY(i), strArray(i))
+                    End If
+                Next i
+
+                For i = intRowIntArray + 1 To intRowStrArray
+                    ListViewMakeRow( _
+                               lvwKJVCUVpy, _
+                               "", "", strArray(i))
+                Next
+
+            End If
+
+        Loop
+
+    End Sub
+End Class

@@ -52,4 +52,5 @@ Partial Class Browser
     Friend WithEvents tsbOnOffPY As System.Windows.Forms.ToolStripButton
     Friend WithEvents tsbOnOffCW As System.Windows.Forms.ToolStripButton
     Friend WithEvents btnCFont As System.Windows.Forms.Button
+    Friend WithEvents tsbSelroRex As System.Windows.Forms.ToolStripButton
 End Class

@@ -202,6 +202,29 @@ Partial Public Class Browser
         BookMarks.Show()
         AddToolStripButtons()
     End Sub
+
+    ''' <summary>
+    ''' Loads the bookmarks file into xmldoc and puts one button per bookmark in ToolStrip3, the
+    ''' left pane. Each button opens its book and chapter the way the navigation buttons do.
+    ''' </summary>
+    Public Sub AddToolStripButtons()
+        xmldoc.Load(xmlBMPath)
+        ToolStrip3.Items.Clear()
+        For Each bm As XmlNode In xmldoc.SelectNodes("/BookMarks/BookMark")
+            Dim tsb As New ToolStripButton(BookMarks.bookMarkCaption(bm))
+            tsb.Tag = bm
+            AddHandler tsb.Click, AddressOf tsbBookMark_Click
+            ToolStrip3.Items.Add(tsb)
+        Next
+    End Sub
+
+    Private Sub tsbBookMark_Click(sender As Object, e As EventArgs)
+        Dim bm As XmlNode = sender.Tag
+        strBookNr = bm("BookNr").InnerText
+        ChapterNr.Text = bm("Chapter").InnerText
+        strChapterNr = ChapterNr.Text
+        selectButton(sender, e)
+    End Sub
     ''' <summary>
     ''' Overwrites the whole file at xmlLSPath. The element names isSimplifiedC and LastStudy must
     ''' stay in step with the ones getLastStudyID looks for.

@@ -1,6 +1,434 @@
 Partial Public Class Browser
     Inherits System.Windows.Forms.Form
 
+    Public Sub TSButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton1.Click
+        If Not IsNumeric(ChapterNr.Text) Then
+            Exit Sub
+
+        ElseIf ChapterNr.Text < 1 Then
+            Exit Sub
+        End If
+        lblBook.Text = TSButton1.Text
+        strBookNr = "1"
+        totalChapNbr = 50
+        If ChapterNr.Text > totalChapNbr Then
+            ChapterNr.Text = "1"
+            strChapterNr = 1
+        End If
+        Dim totalVerseNbr() As String
+        ReDim Preserve totalVerseNbr(totalChapNbr)
+        totalVerseNbr(1) = "031"
+        totalVerseNbr(2) = "025"
+        totalVerseNbr(3) = "024"
+        totalVerseNbr(4) = "026"
+        totalVerseNbr(5) = "032"
+        totalVerseNbr(6) = "022"
+        totalVerseNbr(7) = "024"
+        totalVerseNbr(8) = "022"
+        totalVerseNbr(9) = "029"
+        totalVerseNbr(10) = "032"
+        totalVerseNbr(11) = "032"
+        totalVerseNbr(12) = "020"
+        totalVerseNbr(13) = "018"
+        totalVerseNbr(14) = "024"
+        totalVerseNbr(15) = "021"
+        totalVerseNbr(16) = "016"
+        totalVerseNbr(17) = "027"
+        totalVerseNbr(18) = "033"
+        totalVerseNbr(19) = "038"
+        totalVerseNbr(20) = "018"
+        totalVerseNbr(21) = "034"
+        totalVerseNbr(22) = "024"
+        totalVerseNbr(23) = "020"
+        totalVerseNbr(24) = "067"
+        totalVerseNbr(25) = "034"
+        totalVerseNbr(26) = "035"
+        totalVerseNbr(27) = "046"
+        totalVerseNbr(28) = "022"
+        totalVerseNbr(29) = "035"
+        totalVerseNbr(30) = "043"
+        totalVerseNbr(31) = "055"
+        totalVerseNbr(32) = "032"
+        totalVerseNbr(33) = "020"
+        totalVerseNbr(34) = "031"
+        totalVerseNbr(35) = "029"
+        totalVerseNbr(36) = "043"
+        totalVerseNbr(37) = "036"
+        totalVerseNbr(38) = "030"
+        totalVerseNbr(39) = "023"
+        totalVerseNbr(40) = "023"
+        totalVerseNbr(41) = "057"
+        totalVerseNbr(42) = "038"
+        totalVerseNbr(43) = "034"
+        totalVerseNbr(44) = "034"
+        totalVerseNbr(45) = "028"
+        totalVerseNbr(46) = "034"
+        totalVerseNbr(47) = "031"
+        totalVerseNbr(48) = "022"
+        totalVerseNbr(49) = "033"
+        totalVerseNbr(50) = "026"
+
+        strChapterNr = ChapterNr.Text
+        If Len(strChapterNr) = 1 Then
+            strChapterNr = "00" + strChapterNr
+        ElseIf Len(strChapterNr) = 2 Then
+            strChapterNr = "0" + strChapterNr
+        End If
+        inVerseIDmin = strBookNr + strChapterNr + "000"
+        inVerseIDmax = strBookNr + strChapterNr + totalVerseNbr(strChapterNr)
+        showHtmSelect()
+    End Sub
+
+    Public Sub TSButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton2.Click
+        If Not IsNumeric(ChapterNr.Text) Then
+            Exit Sub
+
+        ElseIf ChapterNr.Text < 1 Then
+            Exit Sub
+        End If
+        lblBook.Text = TSButton2.Text
+        strBookNr = "2"
+        totalChapNbr = 40
+        If ChapterNr.Text > totalChapNbr Then
+            ChapterNr.Text = "1"
+            strChapterNr = 1
+        End If
+        Dim totalVerseNbr() As String
+        ReDim Preserve totalVerseNbr(totalChapNbr)
+        totalVerseNbr(1) = "022"
+        totalVerseNbr(2) = "025"
+        totalVerseNbr(3) = "022"
+        totalVerseNbr(4) = "031"
+        totalVerseNbr(5) = "023"
+        totalVerseNbr(6) = "030"
+        totalVerseNbr(7) = "025"
+        totalVerseNbr(8) = "032"
+        totalVerseNbr(9) = "035"
+        totalVerseNbr(10) = "029"
+        totalVerseNbr(11) = "010"
+        totalVerseNbr(12) = "051"
+        totalVerseNbr(13) = "022"
+        totalVerseNbr(14) = "031"
+        totalVerseNbr(15) = "027"
+        totalVerseNbr(16) = "036"
+        totalVerseNbr(17) = "016"
+        totalVerseNbr(18) = "027"
+        totalVerseNbr(19) = "025"
+        totalVerseNbr(20) = "026"
+        totalVerseNbr(21) = "036"
+        totalVerseNbr(22) = "031"
+        totalVerseNbr(23) = "033"
+        totalVerseNbr(24) = "018"
+        totalVerseNbr(25) = "040"
+        totalVerseNbr(26) = "037"
+        totalVerseNbr(27) = "021"
+        totalVerseNbr(28) = "043"
+        totalVerseNbr(29) = "046"
+        totalVerseNbr(30) = "038"
+        totalVerseNbr(31) = "018"
+        totalVerseNbr(32) = "035"
+        totalVerseNbr(33) = "023"
+        totalVerseNbr(34) = "035"
+        totalVerseNbr(35) = "035"
+        totalVerseNbr(36) = "038"
+        totalVerseNbr(37) = "029"
+        totalVerseNbr(38) = "031"
+        totalVerseNbr(39) = "043"
+        totalVerseNbr(40) = "038"
+
+        strChapterNr = ChapterNr.Text
+        If Len(strChapterNr) = 1 Then
+            strChapterNr = "00" + strChapterNr
+        ElseIf Len(strChapterNr) = 2 Then
+            strChapterNr = "0" + strChapterNr
+        End If
+        inVerseIDmin = strBookNr + strChapterNr + "000"
+        inVerseIDmax = strBookNr + strChapterNr + totalVerseNbr(strChapterNr)
+        showHtmSelect()
+    End Sub
+
+    Public Sub TSButton3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton3.Click
+        If Not IsNumeric(ChapterNr.Text) Then
+            Exit Sub
+
+        ElseIf ChapterNr.Text < 1 Then
+            Exit Sub
+        End If
+        lblBook.Text = TSButton3.Text
+        strBookNr = "3"
+        totalChapNbr = 27
+        If ChapterNr.Text > totalChapNbr Then
+            ChapterNr.Text = "1"
+            strChapterNr = 1
+        End If
+        Dim totalVerseNbr() As String
+        ReDim Preserve totalVerseNbr(totalChapNbr)
+        totalVerseNbr(1) = "017"
+        totalVerseNbr(2) = "016"
+        totalVerseNbr(3) = "017"
+        totalVerseNbr(4) = "035"
+        totalVerseNbr(5) = "019"
+        totalVerseNbr(6) = "030"
+        totalVerseNbr(7) = "038"
+        totalVerseNbr(8) = "036"
+        totalVerseNbr(9) = "024"
+        totalVerseNbr(10) = "020"
+        totalVerseNbr(11) = "047"
+        totalVerseNbr(12) = "008"
+        totalVerseNbr(13) = "059"
+        totalVerseNbr(14) = "057"
+        totalVerseNbr(15) = "033"
+        totalVerseNbr(16) = "034"
+        totalVerseNbr(17) = "016"
+        totalVerseNbr(18) = "030"
+        totalVerseNbr(19) = "037"
+        totalVerseNbr(20) = "027"
+        totalVerseNbr(21) = "024"
+        totalVerseNbr(22) = "033"
+        totalVerseNbr(23) = "044"
+        totalVerseNbr(24) = "023"
+        totalVerseNbr(25) = "055"
+        totalVerseNbr(26) = "046"
+        totalVerseNbr(27) = "034"
+
+        strChapterNr = ChapterNr.Text
+        If Len(strChapterNr) = 1 Then
+            strChapterNr = "00" + strChapterNr
+        ElseIf Len(strChapterNr) = 2 Then
+            strChapterNr = "0" + strChapterNr
+        End If
+        inVerseIDmin = strBookNr + strChapterNr + "000"
+        inVerseIDmax = strBookNr + strChapterNr + totalVerseNbr(strChapterNr)
+        showHtmSelect()
+    End Sub
+
+    Public Sub TSButton4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton4.Click
+        If Not IsNumeric(ChapterNr.Text) Then
+            Exit Sub
+
+        ElseIf ChapterNr.Text < 1 Then
+            Exit Sub
+        End If
+        lblBook.Text = TSButton4.Text
+        strBookNr = "4"
+        totalChapNbr = 36
+        If ChapterNr.Text > totalChapNbr Then
+            ChapterNr.Text = "1"
+            strChapterNr = 1
+        End If
+        Dim totalVerseNbr() As String
+        ReDim Preserve totalVerseNbr(totalChapNbr)
+        totalVerseNbr(1) = "054"
+        totalVerseNbr(2) = "034"
+        totalVerseNbr(3) = "051"
+        totalVerseNbr(4) = "049"
+        totalVerseNbr(5) = "031"
+        totalVerseNbr(6) = "027"
+        totalVerseNbr(7) = "089"
+        totalVerseNbr(8) = "026"
+        totalVerseNbr(9) = "023"
+        totalVerseNbr(10) = "036"
+        totalVerseNbr(11) = "035"
+        totalVerseNbr(12) = "016"
+        totalVerseNbr(13) = "033"
+        totalVerseNbr(14) = "045"
+        totalVerseNbr(15) = "041"
+        totalVerseNbr(16) = "050"
+        totalVerseNbr(17) = "013"
+        totalVerseNbr(18) = "032"
+        totalVerseNbr(19) = "022"
+        totalVerseNbr(20) = "029"
+        totalVerseNbr(21) = "035"
+        totalVerseNbr(22) = "041"
+        totalVerseNbr(23) = "030"
+        totalVerseNbr(24) = "025"
+        totalVerseNbr(25) = "018"
+        totalVerseNbr(26) = "065"
+        totalVerseNbr(27) = "023"
+        totalVerseNbr(28) = "031"
+        totalVerseNbr(29) = "040"
+        totalVerseNbr(30) = "016"
+        totalVerseNbr(31) = "054"
+        totalVerseNbr(32) = "042"
+        totalVerseNbr(33) = "056"
+        totalVerseNbr(34) = "029"
+        totalVerseNbr(35) = "034"
+        totalVerseNbr(36) = "013"
+
+        strChapterNr = ChapterNr.Text
+        If Len(strChapterNr) = 1 Then
+            strChapterNr = "00" + strChapterNr
+        ElseIf Len(strChapterNr) = 2 Then
+            strChapterNr = "0" + strChapterNr
+        End If
+        inVerseIDmin = strBookNr + strChapterNr + "000"
+        inVerseIDmax = strBookNr + strChapterNr + totalVerseNbr(strChapterNr)
+        showHtmSelect()
+    End Sub
+
+    Public Sub TSButton5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton5.Click
+        If Not IsNumeric(ChapterNr.Text) Then
+            Exit Sub
+
+        ElseIf ChapterNr.Text < 1 Then
+            Exit Sub
+        End If
+        lblBook.Text = TSButton5.Text
+        strBookNr = "5"
+        totalChapNbr = 34
+        If ChapterNr.Text > totalChapNbr Then
+            ChapterNr.Text = "1"
+            strChapterNr = 1
+        End If
+        Dim totalVerseNbr() As String
+        ReDim Preserve totalVerseNbr(totalChapNbr)
+        totalVerseNbr(1) = "046"
+        totalVerseNbr(2) = "037"
+        totalVerseNbr(3) = "029"
+        totalVerseNbr(4) = "049"
+        totalVerseNbr(5) = "033"
+        totalVerseNbr(6) = "025"
+        totalVerseNbr(7) = "026"
+        totalVerseNbr(8) = "020"
+        totalVerseNbr(9) = "029"
+        totalVerseNbr(10) = "022"
+        totalVerseNbr(11) = "032"
+        totalVerseNbr(12) = "032"
+        totalVerseNbr(13) = "018"
+        totalVerseNbr(14) = "029"
+        totalVerseNbr(15) = "023"
+        totalVerseNbr(16) = "022"
+        totalVerseNbr(17) = "020"
+        totalVerseNbr(18) = "022"
+        totalVerseNbr(19) = "021"
+        totalVerseNbr(20) = "020"
+        totalVerseNbr(21) = "023"
+        totalVerseNbr(22) = "030"
+        totalVerseNbr(23) = "025"
+        totalVerseNbr(24) = "022"
+        totalVerseNbr(25) = "019"
+        totalVerseNbr(26) = "019"
+        totalVerseNbr(27) = "026"
+        totalVerseNbr(28) = "068"
+        totalVerseNbr(29) = "029"
+        totalVerseNbr(30) = "020"
+        totalVerseNbr(31) = "030"
+        totalVerseNbr(32) = "052"
+        totalVerseNbr(33) = "029"
+        totalVerseNbr(34) = "012"
+
+        strChapterNr = ChapterNr.Text
+        If Len(strChapterNr) = 1 Then
+            strChapterNr = "00" + strChapterNr
+        ElseIf Len(strChapterNr) = 2 Then
+            strChapterNr = "0" + strChapterNr
+        End If
+        inVerseIDmin = strBookNr + strChapterNr + "000"
+        inVerseIDmax = strBookNr + strChapterNr + totalVerseNbr(strChapterNr)
+        showHtmSelect()
+    End Sub
+
+    Public Sub TSButton6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton6.Click
+        If Not IsNumeric(ChapterNr.Text) Then
+            Exit Sub
+
+        ElseIf ChapterNr.Text < 1 Then
+            Exit Sub
+        End If
+        lblBook.Text = TSButton6.Text
+        strBookNr = "6"
+        totalChapNbr = 24
+        If ChapterNr.Text > totalChapNbr Then
+            ChapterNr.Text = "1"
+            strChapterNr = 1
+        End If
+        Dim totalVerseNbr() As String
+        ReDim Preserve totalVerseNbr(totalChapNbr)
+        totalVerseNbr(1) = "018"
+        totalVerseNbr(2) = "024"
+        totalVerseNbr(3) = "017"
+        totalVerseNbr(4) = "024"
+        totalVerseNbr(5) = "015"
+        totalVerseNbr(6) = "027"
+        totalVerseNbr(7) = "026"
+        totalVerseNbr(8) = "035"
+        totalVerseNbr(9) = "027"
+        totalVerseNbr(10) = "043"
+        totalVerseNbr(11) = "023"
+        totalVerseNbr(12) = "024"
+        totalVerseNbr(13) = "033"
+        totalVerseNbr(14) = "015"
+        totalVerseNbr(15) = "063"
+        totalVerseNbr(16) = "010"
+        totalVerseNbr(17) = "018"
+        totalVerseNbr(18) = "028"
+        totalVerseNbr(19) = "051"
+        totalVerseNbr(20) = "009"
+        totalVerseNbr(21) = "045"
+        totalVerseNbr(22) = "034"
+        totalVerseNbr(23) = "016"
+        totalVerseNbr(24) = "033"
+
+        strChapterNr = ChapterNr.Text
+        If Len(strChapterNr) = 1 Then
+            strChapterNr = "00" + strChapterNr
+        ElseIf Len(strChapterNr) = 2 Then
+            strChapterNr = "0" + strChapterNr
+        End If
+        inVerseIDmin = strBookNr + strChapterNr + "000"
+        inVerseIDmax = strBookNr + strChapterNr + totalVerseNbr(strChapterNr)
+        showHtmSelect()
+    End Sub
+
+    Public Sub TSButton7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton7.Click
+        If Not IsNumeric(ChapterNr.Text) Then
+            Exit Sub
+
+        ElseIf ChapterNr.Text < 1 Then
+            Exit Sub
+        End If
+        lblBook.Text = TSButton7.Text
+        strBookNr = "7"
+        totalChapNbr = 21
+        If ChapterNr.Text > totalChapNbr Then
+            ChapterNr.Text = "1"
+            strChapterNr = 1
+        End If
+        Dim totalVerseNbr() As String
+        ReDim Preserve totalVerseNbr(totalChapNbr)
+        totalVerseNbr(1) = "036"
+        totalVerseNbr(2) = "023"
+        totalVerseNbr(3) = "031"
+        totalVerseNbr(4) = "024"
+        totalVerseNbr(5) = "031"
+        totalVerseNbr(6) = "040"
+        totalVerseNbr(7) = "025"
+        totalVerseNbr(8) = "035"
+        totalVerseNbr(9) = "057"
+        totalVerseNbr(10) = "018"
+        totalVerseNbr(11) = "040"
+        totalVerseNbr(12) = "015"
+        totalVerseNbr(13) = "025"
+        totalVerseNbr(14) = "020"
+        totalVerseNbr(15) = "020"
+        totalVerseNbr(16) = "031"
+        totalVerseNbr(17) = "013"
+        totalVerseNbr(18) = "031"
+        totalVerseNbr(19) = "030"
+        totalVerseNbr(20) = "048"
+        totalVerseNbr(21) = "025"
+
+        strChapterNr = ChapterNr.Text
+        If Len(strChapterNr) = 1 Then
+            strChapterNr = "00" + strChapterNr
+        ElseIf Len(strChapterNr) = 2 Then
+            strChapterNr = "0" + strChapterNr
+        End If
+        inVerseIDmin = strBookNr + strChapterNr + "000"
+        inVerseIDmax = strBookNr + strChapterNr + totalVerseNbr(strChapterNr)
+        showHtmSelect()
+    End Sub
+
     ''' <summary>
     ''' Checks run in this order because the numeric test must pass before the text box is compared
     ''' with 1. Comparing non-numeric text with a number throws InvalidCastException. Empty text

@@ -281,6 +281,32 @@ Partial Public Class Browser
     End Function
 
     ''' <summary>
+    ''' The files the program reads and writes stand beside its own assembly. The window opens on
+    ''' the book, chapter and script saved at the last exit: "43003" is book 43, chapter 3.
+    ''' </summary>
+    Private Sub Browser_Load(sender As Object, e As EventArgs) Handles Me.Load
+        tempPathString = System.IO.Path.GetDirectoryName(GetType(Browser).Assembly.Location) & System.IO.Path.DirectorySeparatorChar
+        connectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & tempPathString & "KJVCUVpy.mdb"
+        xmlLSPath = tempPathString & "LastStudy.xml"
+        xmlBMPath = tempPathString & "BookMarks.xml"
+        helpPath = tempPathString & "Help.htm"
+        Dim lastStudy As String = getLastStudyID()
+        setBtnLang()
+        btnKJV.Enabled = True
+        btnCUV.Enabled = True
+        btnPY.Enabled = True
+        tsbManageBM.Enabled = True
+        txtPY.Enabled = True
+        txtCW.Enabled = True
+        tsbSeekVerses.Enabled = True
+        AddToolStripButtons()
+        strBookNr = Mid(lastStudy, 1, Len(lastStudy) - 3)
+        ChapterNr.Text = CInt(Mid(lastStudy, Len(lastStudy) - 2))
+        strChapterNr = ChapterNr.Text
+        selectButton(sender, e)
+    End Sub
+
+    ''' <summary>
     ''' The list view is hidden so the browser page is visible. The same step is taken before each
     ''' web page below.
     ''' </summary>

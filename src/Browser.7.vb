@@ -348,6 +348,16 @@ Partial Public Class Browser
         lvwKJVCUVpy.Hide()
         WebBrowser1.Url = New Uri("http://www.bibleapp.example")
     End Sub
+
+    Private Sub tsbManage_Click(sender As Object, e As EventArgs) Handles tsbManage.Click
+        lvwKJVCUVpy.Hide()
+        WebBrowser1.Url = New Uri("http://www.bibleapp.example/WebSites/index.htm")
+    End Sub
+
+    Private Sub tsbNearGod_Click(sender As Object, e As EventArgs) Handles tsbNearGod.Click
+        lvwKJVCUVpy.Hide()
+        WebBrowser1.Url = New Uri("http://www.bibleapp.example/NearGod/index.htm")
+    End Sub
     Private Sub Browser_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
         strBookNr = strBookNr
         strChapterNr = strChapterNr

@@ -26,6 +26,7 @@ Partial Public Class Browser
         Me.tsbUpgrade = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator
         Me.tsbSingAlong = New System.Windows.Forms.ToolStripButton
+        Me.tsbNearGod = New System.Windows.Forms.ToolStripButton
         Me.tsbSelroRex = New System.Windows.Forms.ToolStripButton
         Me.tsbContactUs = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator
@@ -224,7 +225,7 @@ Partial Public Class Browser
         'ToolStrip1
         '
         Me.ToolStrip1.CanOverflow = False
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton1, Me.tsbOnOffKJV, Me.tsbOnOffCW, Me.tsbOnOffPY, Me.ToolStripSeparator6, Me.tsbManageBM, Me.ToolStripSeparator7, Me.tsbHelp, Me.tsbUpgrade, Me.ToolStripSeparator5, Me.tsbSingAlong, Me.tsbSelroRex, Me.tsbContactUs, Me.ToolStripSeparator2, Me.tsbManage, Me.ToolStripSeparator3})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton1, Me.tsbOnOffKJV, Me.tsbOnOffCW, Me.tsbOnOffPY, Me.ToolStripSeparator6, Me.tsbManageBM, Me.ToolStripSeparator7, Me.tsbHelp, Me.tsbUpgrade, Me.ToolStripSeparator5, Me.tsbSingAlong, Me.tsbNearGod, Me.tsbSelroRex, Me.tsbContactUs, Me.ToolStripSeparator2, Me.tsbManage, Me.ToolStripSeparator3})
         Me.ToolStrip1.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.VerticalStackWithOverflow
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip1.Name = "ToolStrip1"
@@ -319,6 +320,13 @@ Partial Public Class Browser
         Me.tsbSingAlong.Name = "tsbSingAlong"
         Me.tsbSingAlong.Size = New System.Drawing.Size(148, 19)
         Me.tsbSingAlong.Text = "SingAlong"
+        '
+        'tsbNearGod
+        '
+        Me.tsbNearGod.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.tsbNearGod.Name = "tsbNearGod"
+        Me.tsbNearGod.Size = New System.Drawing.Size(148, 19)
+        Me.tsbNearGod.Text = "NearGod"
         '
         'tsbSelroRex
         '

@@ -298,6 +298,9 @@ Partial Public Class Browser
         tsbManageBM.Enabled = True
         txtPY.Enabled = True
         txtCW.Enabled = True
+        ' Mono sizes a ToolStripTextBox to its text, not its Size; this keeps the designer's width.
+        txtPY.TextBox.MinimumSize = New Size(125, 0)
+        txtCW.TextBox.MinimumSize = New Size(125, 0)
         tsbSeekVerses.Enabled = True
         AddToolStripButtons()
         strBookNr = Mid(lastStudy, 1, Len(lastStudy) - 3)

@@ -151,6 +151,7 @@ Public Class BrowserTests
     <Fact>
     Public Sub SearchListsTheVersesWithTheChineseAndOrThePinYin()
         Dim b As Browser = Start("1001")
+        Assert.All({b.txtPY, b.txtCW}, Sub(t) Assert.InRange(t.Bounds.Width, 125, 1000))
         b.txtCW.Text = "光"
         PressEnter(b.txtCW)
         Assert.True(Forms.foundList.Visible)

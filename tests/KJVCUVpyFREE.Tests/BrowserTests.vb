@@ -17,7 +17,7 @@ Public Class BrowserTests
         Assert.Equal("3", b.ChapterNr.Text)
         Assert.Equal("Trad", b.btnCFont.Text)
         Assert.Equal(1, DBTier.cfontSimpFlag)
-        Assert.Equal({"   1", "   2"}, Column(b, 0).Where(Function(c) c <> "").ToArray())
+        Assert.Equal(Enumerable.Range(1, 17).Select(Function(n) "   " & n), Column(b, 0).Where(Function(c) c <> "").ToArray())
         For Each c As Object In New Object() {b.btnKJV, b.btnCUV, b.btnPY, b.tsbManageBM, b.txtPY, b.txtCW, b.tsbSeekVerses}
             Assert.True(c.Enabled)
         Next
@@ -105,12 +105,14 @@ Public Class BrowserTests
         Dim b As Browser = Start("43003")
         b.btnCUV.PerformClick()
         Assert.Equal({"Verse", "KJV", "CUV"}, Headers(b))
-        Assert.StartsWith("For God so loved", Column(b, 1)(0))
+        Dim row As Integer = Array.IndexOf(Column(b, 0), "   16")
+        Assert.StartsWith("For God so loved", Column(b, 1)(row))
         ' The Chinese is cut into rows of 23 characters.
-        Assert.Equal("神愛世人，甚至將他的獨生子賜給他們，叫一切信他", Column(b, 2)(0))
+        Assert.Equal("神愛世人，甚至將他的獨生子賜給他們，叫一切信他", Column(b, 2)(row))
         b.btnPY.PerformClick()
         Assert.Equal({"Verse", "KJV", "PinYin"}, Headers(b))
-        Assert.StartsWith("shen2 ai4 shi4 ren2", Column(b, 2)(0))
+        row = Array.IndexOf(Column(b, 0), "   16")
+        Assert.StartsWith("shen2 ai4 shi4 ren2", Column(b, 2)(row))
         b.btnKJV.PerformClick()
         Assert.Equal({"Verse", "KJV"}, Headers(b))
     End Sub

@@ -20,7 +20,7 @@ Public Class DBTierTests
 
     <Fact>
     Public Sub VersesListLoadsEveryVerse()
-        Assert.Equal(16, db.VersesList().Tables("CUVPY").Rows.Count)
+        Assert.Equal(31, db.VersesList().Tables("CUVPY").Rows.Count)
     End Sub
 
     <Fact>

@@ -313,6 +313,7 @@ Partial Public Class Browser
                     chpos = 0
                 End If
                 grfx.Dispose()
+                font1.Dispose()
                 chpos = InStr(chpos + 1, str1, temstr, CompareMethod.Text)
             Loop
 
@@ -327,6 +328,8 @@ Partial Public Class Browser
             End If
 
         Loop
+        sqlReader.Close()
+        myConnection.Close()
 
     End Sub
 
@@ -509,6 +512,7 @@ Partial Public Class Browser
                     chpos = 0
                 End If
                 grfx.Dispose()
+                font1.Dispose()
                 chpos = InStr(chpos + 1, str3rd, chvstring, CompareMethod.Text)
             Loop
 
@@ -558,6 +562,8 @@ Partial Public Class Browser
             End If
 
         Loop
+        sqlReader.Close()
+        myConnection.Close()
 
     End Sub
 

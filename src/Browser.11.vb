@@ -148,6 +148,7 @@ Partial Public Class Browser
                     i = 0
                 End If
                 grfx.Dispose()
+                sgfxFont.Dispose()
 
                 i = InStr(i + 1, strVersePY, strValue, Microsoft.VisualBasic.CompareMethod.Text)
 
@@ -211,6 +212,7 @@ Partial Public Class Browser
                     i = 0
                 End If
                 grfx.Dispose()
+                sgfxFont.Dispose()
 
                 i = InStr(i + 1, strKJV, strValue, Microsoft.VisualBasic.CompareMethod.Text)
 
@@ -282,6 +284,8 @@ Partial Public Class Browser
             End If
 
         Loop
+        objReader.Close()
+        objConn.Close()
 
     End Sub
 End Class

@@ -56,10 +56,10 @@ Partial Public Class Browser
         myChapterListInstance(20) = "030"
         myChapterListInstance(21) = "031"
         myChapterListInstance(22) = "029"
-        myChapterListInstance(23) = "034"
+        myChapterListInstance(23) = "035"
         myChapterListInstance(24) = "034"
         myChapterListInstance(25) = "028"
-        myChapterListInstance(26) = "027"
+        myChapterListInstance(26) = "028"
         myChapterListInstance(27) = "027"
         myChapterListInstance(28) = "028"
         myChapterListInstance(29) = "027"
@@ -112,7 +112,7 @@ Partial Public Class Browser
         myChapterListInstance(4) = "016"
         myChapterListInstance(5) = "020"
         myChapterListInstance(6) = "012"
-        myChapterListInstance(7) = "028"
+        myChapterListInstance(7) = "029"
         myChapterListInstance(8) = "017"
         myChapterListInstance(9) = "018"
         myChapterListInstance(10) = "020"
@@ -322,7 +322,7 @@ Partial Public Class Browser
         myChapterListInstance(31) = "040"
         myChapterListInstance(32) = "044"
         myChapterListInstance(33) = "026"
-        myChapterListInstance(34) = "020"
+        myChapterListInstance(34) = "022"
         myChapterListInstance(35) = "019"
         myChapterListInstance(36) = "032"
         myChapterListInstance(37) = "021"
@@ -331,7 +331,7 @@ Partial Public Class Browser
         myChapterListInstance(40) = "016"
         myChapterListInstance(41) = "018"
         myChapterListInstance(42) = "022"
-        myChapterListInstance(43) = "012"
+        myChapterListInstance(43) = "013"
         myChapterListInstance(44) = "030"
         myChapterListInstance(45) = "005"
         myChapterListInstance(46) = "028"
@@ -392,7 +392,7 @@ Partial Public Class Browser
 
     ''' <summary>
     ''' Book "26", 48 chapters, with the same steps as the book "20" handler. Chapter 16 gives
-    ''' "26016000" to "26016062".
+    ''' "26016000" to "26016063".
     ''' </summary>
     Public Sub TSButton26_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton26.Click
         Dim myChapterListInstance() As String
@@ -425,9 +425,9 @@ Partial Public Class Browser
         myChapterListInstance(13) = "023"
         myChapterListInstance(14) = "023"
         myChapterListInstance(15) = "008"
-        myChapterListInstance(16) = "062"
+        myChapterListInstance(16) = "063"
         myChapterListInstance(17) = "024"
-        myChapterListInstance(18) = "031"
+        myChapterListInstance(18) = "032"
         myChapterListInstance(19) = "014"
         myChapterListInstance(20) = "049"
         myChapterListInstance(21) = "032"
@@ -448,7 +448,7 @@ Partial Public Class Browser
         myChapterListInstance(36) = "038"
         myChapterListInstance(37) = "028"
         myChapterListInstance(38) = "023"
-        myChapterListInstance(39) = "028"
+        myChapterListInstance(39) = "029"
         myChapterListInstance(40) = "049"
         myChapterListInstance(41) = "026"
         myChapterListInstance(42) = "020"

@@ -465,7 +465,7 @@ Partial Public Class Browser
         verseMax(4) = "054"
         verseMax(5) = "047"
         verseMax(6) = "071"
-        verseMax(7) = "052"
+        verseMax(7) = "053"
         verseMax(8) = "059"
         verseMax(9) = "041"
         verseMax(10) = "042"

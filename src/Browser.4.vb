@@ -127,7 +127,7 @@ Partial Public Class Browser
         End If
         ReDim Preserve vs(totalChapNbr)
         vs(1) = "029"
-        vs(2) = "022"
+        vs(2) = "023"
         vs(3) = "025"
         vs(4) = "018"
 

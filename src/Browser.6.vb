@@ -128,7 +128,7 @@ Partial Public Class Browser
         Dim rowSpanNum As Integer
 
         ' Each record yields its own table.
-        While oDataReaderText.Read()
+        While oDataReaderText IsNot Nothing AndAlso oDataReaderText.Read()
 
             posVerse = 0
             iArray = 0
@@ -187,7 +187,7 @@ Partial Public Class Browser
 
                         If strRemark(i) = "." Then
                         Else
-                            posVerse = posVerse + 1
+                            posVerse = UBound(strRemark) + 1
                             ReDim Preserve strRemark(posVerse)
 
                             iArray = posVerse
@@ -315,10 +315,12 @@ Partial Public Class Browser
                 g1 = CreateGraphics()
                 mf = New Font("Tahoma", 9)
                 mySize = g1.MeasureString(pys, mf)
+                mf.Dispose()
 
                 If mySize.Width > 744 Then
                     mySize.Width = mySize.Width
                     j = j - 1
+                    g1.Dispose()
                     Exit For
                 End If
                 g1.Dispose()

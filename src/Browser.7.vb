@@ -364,9 +364,9 @@ Partial Public Class Browser
     Private Sub Browser_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
         strBookNr = strBookNr
         strChapterNr = strChapterNr
-        ' Book and chapter are joined with no separator. The book handlers leave the chapter padded
-        ' to three digits, so book "43" and chapter "003" give "43003", as Browser_Load reads it.
-        Dim strBCVid = strBookNr & strChapterNr
+        ' Book and chapter are joined with no separator, the chapter padded to three digits, so
+        ' book "43" and chapter "3" or "003" give "43003", as Browser_Load reads it.
+        Dim strBCVid = strBookNr & strChapterNr.PadLeft(3, "0"c)
         saveParams(cfontSimpFlag, strBCVid)
     End Sub
 

@@ -116,7 +116,7 @@ Partial Public Class Browser
         PrintLine(1, varLetterHead) 'Tag 1
         PrintLine(1, varLetterMeta) 'Tag 1
 
-        Do While oDataTable.Read
+        Do While oDataTable IsNot Nothing AndAlso oDataTable.Read
             LCount = 0
             varPOS = 0
             ' VersePY is split on single spaces. A token ends only at a space, so any text after
@@ -182,7 +182,7 @@ Partial Public Class Browser
                     ElseIf PYBindingString(iCount) = "." Then
 
                     Else
-                        LCount = LCount + 1
+                        LCount = UBound(PYBindingString) + 1
                         ReDim Preserve PYBindingString(LCount)
                         varPOS = LCount
 
@@ -276,9 +276,11 @@ Partial Public Class Browser
                 Dim textSize As New SizeF
                 Dim f As New System.Drawing.Font("Tahoma", 9)
                 textSize = g.MeasureString(varTotalPYLine, f)
+                f.Dispose()
                 If textSize.Width > 744 Then
                     textSize.Width = textSize.Width
                     pi = pi - 1
+                    g.Dispose()
                     Exit For
                 End If
                 g.Dispose()
@@ -369,12 +371,12 @@ Partial Public Class Browser
 
                 varCharLine = varLetterBreakEnd
                 PrintLine(1, varCharLine) 'Tag B
-                PrintLine(1, varLetterTable) 'Tag C
+                PrintLine(1, varLetterTableEnd) 'Tag C
                 '判斷還要做多少此次數的迴圈
                 If varBoxCount > 1 Then
                     For pi = 1 To varBoxCount - 1
                         PrintLine(1, varLetterTable) 'Tag 4
-                        PrintLine(1, varLetterNumStart) 'Tag 4
+                        PrintLine(1, varLetterNumStart & varLetterNumEnd) 'Tag 4
                         For kk = varLabelNum * pi To varLabelNum * (pi + 1) - 1
                             varCheck = Asc(Mid(PYBindingString(kk), 1, 1))
                             If varCheck >= 97 Or varCheck >= 122 Then
@@ -406,6 +408,7 @@ Partial Public Class Browser
                         Next
                         varCharLine = varLetterBreakEnd
                         PrintLine(1, varCharLine) 'Tag B
+                        PrintLine(1, varLetterTableEnd) 'Tag B
                     Next
                     PrintLine(1, varLetterTable) 'Tag D
                     ' An empty number cell keeps the follow-on rows of a verse indented under the
@@ -442,6 +445,7 @@ Partial Public Class Browser
                     varCharLine = varLetterBreakEnd
                     PrintLine(1, varCharLine) 'Tag B
                 Else
+                    PrintLine(1, varLetterTable) 'Tag D
                     varCharLine = varLetterNumStart & varLetterNumEnd
                     PrintLine(1, varCharLine) 'Tag D-1
                     For kk = varLabelNum To varPYCount

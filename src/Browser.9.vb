@@ -147,7 +147,7 @@ Partial Public Class Browser
 
 
         ' An empty range writes only the head and closing tags, giving a blank page.
-        While DataReader.Read() = True
+        While DataReader IsNot Nothing AndAlso DataReader.Read() = True
 
             enccc = ""
             ' The number shown beside each verse is this 1-based row counter, not the VerseID. It

@@ -303,9 +303,9 @@ Public Class DBTier
             objDataReader = objCommand.ExecuteReader( _
                 CommandBehavior.SingleResult)
 
-            ' If no row matches, Read returns False and GetString throws. The catch shows the
-            ' message, and strVerse and strVersePY keep their earlier values. Only the first
-            ' matching row is read.
+            ' If no row matches, Read returns False and GetString throws. The catch closes the
+            ' connection and shows the message, and strVerse and strVersePY keep their earlier
+            ' values. Only the first matching row is read.
             objDataReader.Read()
             strVerse = (objDataReader.GetString(1))
 
@@ -314,6 +314,7 @@ Public Class DBTier
             objConn.Close()
 
         Catch ex As Exception
+            objConn.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -360,6 +361,7 @@ Public Class DBTier
             objConn.Close()
 
         Catch ex As Exception
+            objConn.Close()
             MsgBox(ex.Message)
         End Try
     End Sub

@@ -21,7 +21,9 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Function ExecuteReader(ByVal behavior As CommandBehavior) As OleDbDataReader
-            Return New OleDbDataReader(sqliteCommand().ExecuteReader(behavior))
+            Dim reader As Global.Mono.Data.Sqlite.SqliteDataReader = sqliteCommand().ExecuteReader(behavior)
+            Connection.used.Add(reader)
+            Return New OleDbDataReader(reader)
         End Function
 
         ''' <summary>
@@ -30,9 +32,11 @@ Namespace Global.System.Data.OleDb
         ''' </summary>
         Friend Function sqliteCommand() As Global.Mono.Data.Sqlite.SqliteCommand
             Dim cmd As New Global.Mono.Data.Sqlite.SqliteCommand(CommandText, Connection.sqlite)
+            Connection.used.Add(cmd)
             Dim byName As Boolean = CommandText.StartsWith("EXECUTE ", StringComparison.OrdinalIgnoreCase)
             If byName Then
                 Dim lookup As New Global.Mono.Data.Sqlite.SqliteCommand("SELECT SQL FROM SavedQueries WHERE Name = ?", Connection.sqlite)
+                Connection.used.Add(lookup)
                 lookup.Parameters.Add(New Global.Mono.Data.Sqlite.SqliteParameter() With {.Value = CommandText.Substring(8).Trim()})
                 cmd.CommandText = CStr(lookup.ExecuteScalar())
             End If

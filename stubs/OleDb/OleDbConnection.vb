@@ -7,6 +7,12 @@ Namespace Global.System.Data.OleDb
         Friend ReadOnly sqlite As Global.Mono.Data.Sqlite.SqliteConnection
 
         ''' <summary>
+        ''' The commands and readers run on this connection. SQLite keeps the file open while one of
+        ''' their statements lives, so Close ends them, newest first, as OLE DB's Close ends its readers.
+        ''' </summary>
+        Friend ReadOnly used As New Global.System.Collections.Generic.List(Of IDisposable)
+
+        ''' <summary>
         ''' Access SQL calls InStr(start, text, find); SQLite's own instr takes two arguments.
         ''' </summary>
         Shared Sub New()
@@ -25,6 +31,10 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Public Sub Close()
+            For i As Integer = used.Count - 1 To 0 Step -1
+                used(i).Dispose()
+            Next
+            used.Clear()
             sqlite.Close()
         End Sub
 

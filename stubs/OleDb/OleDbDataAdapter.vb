@@ -14,7 +14,8 @@ Namespace Global.System.Data.OleDb
         ''' Opens the connection when it is closed, and closes it again, as OLE DB's adapter does.
         ''' </summary>
         Public Function Fill(ByVal dataSet As DataSet, ByVal srcTable As String) As Integer
-            Return New Global.Mono.Data.Sqlite.SqliteDataAdapter(SelectCommand.sqliteCommand()).Fill(dataSet, srcTable)
+            Fill = New Global.Mono.Data.Sqlite.SqliteDataAdapter(SelectCommand.sqliteCommand()).Fill(dataSet, srcTable)
+            SelectCommand.Connection.Close()
         End Function
 
     End Class

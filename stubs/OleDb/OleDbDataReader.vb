@@ -18,6 +18,10 @@ Namespace Global.System.Data.OleDb
             Return reader.GetString(ordinal)
         End Function
 
+        Public Sub Close()
+            reader.Close()
+        End Sub
+
     End Class
 
 End Namespace

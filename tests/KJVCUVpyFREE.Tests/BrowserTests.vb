@@ -60,6 +60,10 @@ Public Class BrowserTests
         b.TSButton1.PerformClick()
         Assert.Equal("1", b.ChapterNr.Text)
         Assert.Equal("1001000", DBTier.inVerseIDmin)
+        ' Colossians 2 ends at verse 23.
+        b.ChapterNr.Text = "2"
+        b.TSButton51.PerformClick()
+        Assert.Equal("51002023", DBTier.inVerseIDmax)
     End Sub
 
     <Theory>
@@ -103,6 +107,7 @@ Public Class BrowserTests
     <Fact>
     Public Sub CUVAndPinYinButtonsPairTheirColumnWithTheKJV()
         Dim b As Browser = Start("43003")
+        Dim openBefore As Integer = OpenHandles(Folder & "KJVCUVpy.mdb")
         b.btnCUV.PerformClick()
         Assert.Equal({"Verse", "KJV", "CUV"}, Headers(b))
         Dim row As Integer = Array.IndexOf(Column(b, 0), "   16")
@@ -115,6 +120,8 @@ Public Class BrowserTests
         Assert.StartsWith("shen2 ai4 shi4 ren2", Column(b, 2)(row))
         b.btnKJV.PerformClick()
         Assert.Equal({"Verse", "KJV"}, Headers(b))
+        ' Each list closes its connection to the database.
+        Assert.Equal(openBefore, OpenHandles(Folder & "KJVCUVpy.mdb"))
     End Sub
 
     <Fact>
@@ -136,6 +143,42 @@ Public Class BrowserTests
         page = File.ReadAllText(Folder & "neargod.htm")
         Assert.Contains("&#36215;&#21021;", page)
         Assert.DoesNotContain(".gif", page)
+        ' PinYin alone: John 3:2 takes three rows, 3:11 two; each row's table and number cell close.
+        b.tsbOnOffPY.PerformClick()
+        b.tsbOnOffCW.PerformClick()
+        b.ChapterNr.Text = "3"
+        b.TSButton43.PerformClick()
+        page = File.ReadAllText(Folder & "selrorex.net")
+        Assert.Equal(Split(page, "<table").Length, Split(page, "</table>").Length)
+        Assert.Equal(Split(page, "color='sienna'>").Length, Split(page, "</div></td>").Length)
+    End Sub
+
+    <Fact>
+    Public Sub PagesPutACommaUnderEachPauseMarkThePinYinLeavesOut()
+        Dim b As Browser = Start("1001")
+        Dim database As String = CopyOfTheDatabase()
+        DBTier.strIDVerse = "金、銀、銅、鐵"
+        DBTier.strIDVersePY = "jin1 yin2 tong2 tie3 "
+        Call New DBTier().VerseIDUpdate("CUVPY", "1001001")
+        b.tsbOnOffKJV.PerformClick()
+        Assert.Contains("tie</font>", File.ReadAllText(Folder & "selrorex.net"))
+        b.tsbOnOffCW.PerformClick()
+        Assert.Contains("tie</font>", File.ReadAllText(Folder & "selrorex.net"))
+        CloseAll()
+        File.Delete(database)
+    End Sub
+
+    <Fact>
+    Public Sub PagesEndWhenTheDatabaseCannotBeOpened()
+        Dim b As Browser = Start("1001")
+        b.tsbOnOffKJV.PerformClick()
+        DBTier.connectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Folder & "missing/KJVCUVpy.mdb"
+        For Each button As ToolStripButton In {b.tsbOnOffCW, b.tsbOnOffCW, b.tsbOnOffPY}
+            Dim click As New Threading.Thread(AddressOf button.PerformClick) With {.IsBackground = True}
+            click.Start()
+            Assert.True(click.Join(10000), button.Name)
+        Next
+        Assert.Contains("</html>", File.ReadAllText(Folder & "neargod.htm"))
     End Sub
 
     <Fact>
@@ -213,6 +256,9 @@ Public Class BrowserTests
         Assert.True(Forms.BookMarks.Visible)
         Assert.Equal("1", Forms.BookMarks.txtChapID.Text)
         Assert.Equal("3", Forms.BookMarks.txtVerseID.Text)
+        ' The found verse's chapter is saved at exit, padded as the next start reads it.
+        b.Close()
+        Assert.Contains("<LastStudy>1001</LastStudy>", File.ReadAllText(Folder & "LastStudy.xml"))
     End Sub
 
     <Fact>

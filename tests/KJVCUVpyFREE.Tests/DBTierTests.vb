@@ -4,14 +4,9 @@
 Public Class DBTierTests
     Implements IDisposable
 
-    Private ReadOnly database As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".mdb")
     Private ReadOnly browser As Browser = Start("1001")
+    Private ReadOnly database As String = CopyOfTheDatabase()
     Private ReadOnly db As New DBTier()
-
-    Public Sub New()
-        File.Copy(Folder & "KJVCUVpy.mdb", database)
-        DBTier.connectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & database
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()

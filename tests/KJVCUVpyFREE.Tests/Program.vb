@@ -71,4 +71,25 @@ Friend Module Program
         Return b.lvwKJVCUVpy.Columns.Cast(Of ColumnHeader)().Select(Function(c) c.Text).ToArray()
     End Function
 
+    ''' <summary>
+    ''' Points the program at a copy of the built database in a temporary folder, and gives its path.
+    ''' </summary>
+    Friend Function CopyOfTheDatabase() As String
+        Dim database As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".mdb")
+        File.Copy(Folder & "KJVCUVpy.mdb", database)
+        DBTier.connectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & database
+        Return database
+    End Function
+
+    Private Declare Function readlink Lib "libc" (ByVal path As String, ByVal buffer As Byte(), ByVal size As IntPtr) As IntPtr
+
+    ''' <summary>
+    ''' How many of this process's open files are the given file, as Linux lists them in /proc/self/fd.
+    ''' </summary>
+    Friend Function OpenHandles(ByVal file As String) As Integer
+        Dim buffer(4095) As Byte
+        Return Directory.GetFiles("/proc/self/fd").Count(Function(fd) Text.Encoding.UTF8.GetString(buffer, 0, _
+            Math.Max(0, CInt(readlink(fd, buffer, New IntPtr(buffer.Length))))) = file)
+    End Function
+
 End Module

@@ -316,14 +316,13 @@ Partial Public Class Browser
                 mf = New Font("Tahoma", 9)
                 mySize = g1.MeasureString(pys, mf)
                 mf.Dispose()
+                g1.Dispose()
 
                 If mySize.Width > 744 Then
                     mySize.Width = mySize.Width
                     j = j - 1
-                    g1.Dispose()
                     Exit For
                 End If
-                g1.Dispose()
             Next j
 
             PrintLine(1, strTableBegin)

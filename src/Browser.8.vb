@@ -277,13 +277,12 @@ Partial Public Class Browser
                 Dim f As New System.Drawing.Font("Tahoma", 9)
                 textSize = g.MeasureString(varTotalPYLine, f)
                 f.Dispose()
+                g.Dispose()
                 If textSize.Width > 744 Then
                     textSize.Width = textSize.Width
                     pi = pi - 1
-                    g.Dispose()
                     Exit For
                 End If
-                g.Dispose()
             Next
 
             PrintLine(1, varLetterTable) 'Tag 2

@@ -54,5 +54,56 @@ Partial Class Browser
     Friend WithEvents TSButton32 As System.Windows.Forms.ToolStripButton
     Friend WithEvents TSButton33 As System.Windows.Forms.ToolStripButton
     Friend WithEvents TSButton34 As System.Windows.Forms.ToolStripButton
-
+    Friend WithEvents TSButton35 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton36 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton37 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton13 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton26 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton38 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton39 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip8 As System.Windows.Forms.ToolStrip
+    Friend WithEvents TSButton49 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip9 As System.Windows.Forms.ToolStrip
+    Friend WithEvents TSButton58 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip7 As System.Windows.Forms.ToolStrip
+    Friend WithEvents TSButton40 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton41 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton42 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton43 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton44 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton45 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton46 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton47 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton48 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents lblBook As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ChapterNr As System.Windows.Forms.TextBox
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents TSButton50 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton51 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton52 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton53 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton54 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton55 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton56 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton57 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton64 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton65 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton66 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton59 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton60 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton61 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton62 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSButton63 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSeekVerses As System.Windows.Forms.ToolStripButton
+    Friend WithEvents txtPY As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents tsbManageBM As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbHelp As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbUpgrade As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbContactUs As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbOnOffPY As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbOnOffCW As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnCFont As System.Windows.Forms.Button
+    Friend WithEvents tsbSelroRex As System.Windows.Forms.ToolStripButton
 End Class

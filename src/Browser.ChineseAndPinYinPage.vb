@@ -22,7 +22,7 @@ Partial Public Class Browser
         On Error Resume Next
         Dim colsStr As String = " "
         Dim rowsMax As Integer = 0
-        Dim rowsValue As String = CStr(0)
+        Dim rowsValue As String = "0"
 
         Dim strSQL As String
         ' Both queries return the script column in position 1, so GetString(1) reads traditional
@@ -319,7 +319,6 @@ Partial Public Class Browser
                 g1.Dispose()
 
                 If mySize.Width > 744 Then
-                    mySize.Width = mySize.Width
                     j = j - 1
                     Exit For
                 End If
@@ -623,8 +622,6 @@ Partial Public Class Browser
         PrintLine(1, strHtmlEnd)
 
         FileClose(1)
-
-        rowsMax = rowsMax
 
         oConnectionText.Close()
 

@@ -265,7 +265,6 @@ Partial Public Class Browser
 
             lvwKJVCUVpy.Hide()
 
-            DBTier.pyOnOffFlag = DBTier.pyOnOffFlag
             If (DBTier.pyOnOffFlag = 0) Then
                 showHtmNOpy(DBTier.inVerseIDmin, DBTier.inVerseIDmax)
             Else
@@ -282,33 +281,31 @@ Partial Public Class Browser
     ''' <summary>
     ''' Raised by the form's own MouseDown event. Only the right button opens the bookmark form.
     ''' </summary>
-    Private Sub WebBrowser1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub Browser_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
 
-        Dim xxx As Integer
+        Dim chapter As Integer
         Dim ndx As Integer
 
         If e.Button = Windows.Forms.MouseButtons.Right Then
 
-            DBTier.strBookNr = DBTier.strBookNr
-            DBTier.strChapterNr = DBTier.strChapterNr
-            BookMarks.txtChapID.Text = xxx
+            BookMarks.txtChapID.Text = chapter
             BookMarks.txtVerseID.Text = CInt(DBTier.strVerseNr)
             BookMarks.Show()
-            Dim qq As String
+            Dim firstVerseID As String
 
             ' ndx is never assigned, so this always reads entry 1.
-            qq = DBTier.gstrVerseID(ndx + 1)
+            firstVerseID = DBTier.gstrVerseID(ndx + 1)
 
             ' Entries are the book number followed by a 3-digit chapter and a 3-digit verse.
             ' Example: "1001002" gives book "1", chapter "001", verse "002". Everything before the
             ' last six characters is the book, whatever its length.
-            DBTier.strBookNr = Mid(qq, 1, Len(qq) - 6)
-            DBTier.strChapterNr = Mid(qq, Len(DBTier.strBookNr) + 1, 3)
+            DBTier.strBookNr = Mid(firstVerseID, 1, Len(firstVerseID) - 6)
+            DBTier.strChapterNr = Mid(firstVerseID, Len(DBTier.strBookNr) + 1, 3)
             ' The round trip through Integer strips leading zeros: "001" becomes 1 and then "1".
-            xxx = DBTier.strChapterNr
-            DBTier.strChapterNr = xxx
-            DBTier.strVerseNr = Mid(qq, Len(DBTier.strBookNr) + 4, 3)
-            BookMarks.txtChapID.Text = xxx
+            chapter = DBTier.strChapterNr
+            DBTier.strChapterNr = chapter
+            DBTier.strVerseNr = Mid(firstVerseID, Len(DBTier.strBookNr) + 4, 3)
+            BookMarks.txtChapID.Text = chapter
             ' CInt likewise turns "002" into 2.
             BookMarks.txtVerseID.Text = CInt(DBTier.strVerseNr)
             BookMarks.Show()
@@ -325,7 +322,7 @@ Partial Public Class Browser
 
         foundList.Close()
         foundList.Dispose()
-        DBTier.seekMatchFalg = 0
+        DBTier.seekMatchFlag = 0
         Dim alphabet As String
 
         alphabet = ""
@@ -354,7 +351,7 @@ Partial Public Class Browser
 
         foundList.Close()
         foundList.Dispose()
-        DBTier.seekMatchFalg = 0
+        DBTier.seekMatchFlag = 0
 
         If e.KeyChar = ChrW(Keys.Enter) Then
             If txtCW.Text = "" And txtPY.Text = "" Then
@@ -375,7 +372,7 @@ Partial Public Class Browser
 
         foundList.Close()
         foundList.Dispose()
-        DBTier.seekMatchFalg = 0
+        DBTier.seekMatchFlag = 0
 
         If txtCW.Text = "" And txtPY.Text = "" Then
             Exit Sub

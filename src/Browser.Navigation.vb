@@ -163,8 +163,8 @@ Partial Public Class Browser
     ''' selectButton, so the handler reads the same chapter the box shows.
     ''' </summary>
     Private Sub tsbFirst_Click(sender As Object, e As EventArgs) Handles tsbFirst.Click
-        strChapterNr = CStr(1)
-        ChapterNr.Text = CStr(1)
+        strChapterNr = "1"
+        ChapterNr.Text = "1"
         selectButton(sender, e)
     End Sub
     Private Sub tsbPrevious_Click(sender As Object, e As EventArgs) Handles tsbPrevious.Click
@@ -175,8 +175,8 @@ Partial Public Class Browser
         ' The string is compared as a number. For example, going back from chapter 1 gives 0,
         ' which is reset to 1.
         If strChapterNr <= 0 Then
-            strChapterNr = CStr(1)
-            ChapterNr.Text = CStr(1)
+            strChapterNr = "1"
+            ChapterNr.Text = "1"
         End If
         selectButton(sender, e)
     End Sub
@@ -230,13 +230,11 @@ Partial Public Class Browser
     ''' stay in step with the ones getLastStudyID looks for.
     ''' </summary>
     Private Sub saveParams(inSimpFlag As Integer, inBCVid As String)
-        Dim LastStudyElement = ""
         Dim xmlWriter As New XmlTextWriter(xmlLSPath, System.Text.Encoding.UTF8)
         With xmlWriter
             .Formatting = System.Xml.Formatting.Indented
             .WriteStartDocument()
             .WriteStartElement("InitParams")
-            Dim lvi As New ListViewItem()
             .WriteStartElement("Param")
             .WriteElementString("isSimplifiedC", CStr(inSimpFlag))
             .WriteElementString("LastStudy", inBCVid)
@@ -261,9 +259,7 @@ Partial Public Class Browser
         xmlReader.XmlResolver = Nothing
         xmlReader.MoveToContent()
         Dim elementName As String = ""
-        Dim ft As Boolean = True
         While (xmlReader.Read())
-            If ft Then ft = False
             Select Case xmlReader.NodeType
                 Case XmlNodeType.Element
                     ' Text nodes are credited to the most recent start element, so each value must
@@ -324,7 +320,7 @@ Partial Public Class Browser
         WebBrowser1.Url = New Uri("http://www.bibleapp.example/KJVpyBible/index.htm")
     End Sub
 
-    Private Sub tsbGospel_Click(sender As Object, e As EventArgs) Handles tsbContactUs.Click
+    Private Sub tsbContactUs_Click(sender As Object, e As EventArgs) Handles tsbContactUs.Click
         Const OUTLOOK = "Outlook.exe"
         ' The mailto address replaces the Outlook file name given to the constructor. With shell
         ' execution it opens whichever program is registered for mailto.
@@ -362,8 +358,6 @@ Partial Public Class Browser
         WebBrowser1.Url = New Uri("http://www.bibleapp.example/NearGod/index.htm")
     End Sub
     Private Sub Browser_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        strBookNr = strBookNr
-        strChapterNr = strChapterNr
         ' Book and chapter are joined with no separator, the chapter padded to three digits, so
         ' book "43" and chapter "3" or "003" give "43003", as Browser_Load reads it.
         Dim strBCVid = strBookNr & strChapterNr.PadLeft(3, "0"c)

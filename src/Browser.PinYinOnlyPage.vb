@@ -279,7 +279,6 @@ Partial Public Class Browser
                 f.Dispose()
                 g.Dispose()
                 If textSize.Width > 744 Then
-                    textSize.Width = textSize.Width
                     pi = pi - 1
                     Exit For
                 End If
@@ -490,7 +489,6 @@ Partial Public Class Browser
         ' The file has to be closed before the browser loads it, so all written lines are on disk.
         FileClose(1) '關閉第1號檔案
 
-        Count = Count
         dbConnect.Close()
         ' A local path becomes a file URI that the built-in browser navigates to.
         WebBrowser1.Url = New Uri(tmpFile)

@@ -45,7 +45,7 @@ Public Class DBTier
     Public Shared countTable As Integer
     Public Shared countVNbr As Integer
     Public Shared foundFlagChk As Integer
-    Public Shared seekMatchFalg As Integer
+    Public Shared seekMatchFlag As Integer
     Public Shared replacedFlag As Integer
 
     ''' <summary>

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Lists the verses that hold seekVerse and/or seekVersePY. The matches also go to gstrVerseID,
-''' gstrVerse and gstrVersePY from index 1, and seekMatchFalg is set to 1 when there is one.
+''' gstrVerse and gstrVersePY from index 1, and seekMatchFlag is set to 1 when there is one.
 ''' </summary>
 Public Class foundList
 
@@ -24,7 +24,7 @@ Public Class foundList
             lvi.SubItems.Add(gstrVersePY(i))
         Next
         If countTable > 0 Then
-            seekMatchFalg = 1
+            seekMatchFlag = 1
         End If
     End Sub
 

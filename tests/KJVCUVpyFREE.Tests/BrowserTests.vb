@@ -202,7 +202,7 @@ Public Class BrowserTests
         Assert.True(Forms.foundList.Visible)
         Assert.Equal({"1 1:3", "1 1:4", "1 1:5"}, Forms.foundList.lvwFound.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
         Assert.Equal("1001003", DBTier.gstrVerseID(1))
-        Assert.Equal(1, DBTier.seekMatchFalg)
+        Assert.Equal(1, DBTier.seekMatchFlag)
         b.txtCW.Text = ""
         b.txtPY.Text = "qi1"
         PressEnter(b.txtPY)
@@ -214,7 +214,7 @@ Public Class BrowserTests
         b.txtCW.Text = ""
         b.txtPY.Text = ""
         PressEnter(b.txtCW)
-        Assert.Equal(0, DBTier.seekMatchFalg)
+        Assert.Equal(0, DBTier.seekMatchFlag)
         Assert.True(Forms.m_foundList.IsDisposed)
     End Sub
 

@@ -12,33 +12,25 @@ Partial Public Class Browser
     ''' </summary>
     Private Sub showKJV_PY(ByVal minVerseID As String, ByVal maxVerseID As String)
 
-        Dim cmd As New OleDbCommand
-        Dim param As New OleDbParameter
-        Dim nRowSelectIndex As Integer
-
-        Dim intSpacePosition1, intRowIntArray, intRowStrArray As Integer
-        Dim cn, strQuery, strToDo As String
-        Dim i, j, k As Integer
-        Dim nTime, nTotalSuperString As Decimal
-        Dim foundSuperFlag, foundBMLines As Integer
-        Dim strArrayKJV() As String
-        Dim strArrayPY() As String
-        Dim tbh, tbhPY As String
-        Dim strArray() As String
-        Dim strArrayPY2 As String
-        Dim strValue As String
-        Dim strKJVTranfer As String
+        Dim kjvRowCount, pyRowCount As Integer
+        Dim strQuery, strToDo As String
+        Dim i As Integer
+        Dim cutFlag As Integer
+        Dim kjvRows() As String
+        Dim verseLabel As String
+        Dim pyRows() As String
+        Dim strRest As String
+        Dim strSpace As String
         Dim rowCount As Integer
-        Dim enc As Encoding = Encoding.Unicode
 
-        strValue = " "
-        Dim chapNbr As Integer = 0
-        foundSuperFlag = 0
-        ReDim strArrayPY(0)
+        strSpace = " "
+        Dim verseNbr As Integer = 0
+        cutFlag = 0
+        ReDim kjvRows(0)
 
-        strArrayPY(0) = ""
-        ReDim strArray(0)
-        strArray(0) = ""
+        kjvRows(0) = ""
+        ReDim pyRows(0)
+        pyRows(0) = ""
 
         ' VerseID is compared as text, so the range follows book, chapter and verse order only
         ' while every ID has the same zero-padded width.
@@ -75,17 +67,15 @@ Partial Public Class Browser
         Do While objReader.Read
 
             rowCount = 0
-            intRowIntArray = 0
-            intRowStrArray = 0
+            kjvRowCount = 0
+            pyRowCount = 0
 
-            foundSuperFlag = 0
-            ' chapNbr counts rows read and starts at 1 on each call, so the label is the verse's
+            cutFlag = 0
+            ' verseNbr counts rows read and starts at 1 on each call, so the label is the verse's
             ' position in this range, not a number from the database.
-            chapNbr += 1
+            verseNbr += 1
 
-            Dim StrVerseID As String
             Dim strVerse As String
-            Dim strVerseS As String
             Dim strVersePY As String
             Dim strKJV As String
 
@@ -99,11 +89,11 @@ Partial Public Class Browser
             strVersePY = objReader.GetString(3)
             strKJV = objReader.GetString(4)
 
-            strValue = " "
-            ' strArray receives the pinyin rows and intRowStrArray counts them; the KJV pass below
-            ' uses strArrayPY and intRowIntArray instead. Text with no space skips the loop and
+            strSpace = " "
+            ' pyRows receives the pinyin rows and pyRowCount counts them; the KJV pass below
+            ' uses kjvRows and kjvRowCount instead. Text with no space skips the loop and
             ' becomes a single row.
-            i = InStr(1, strVersePY, strValue, Microsoft.VisualBasic.CompareMethod.Text) ' initializing the starting value is equal to 1
+            i = InStr(1, strVersePY, strSpace, Microsoft.VisualBasic.CompareMethod.Text) ' initializing the starting value is equal to 1
             strToDo = ""
             While i > 0      ' test if there are spaces, while the condition is still true
                 If i > 0 Then
@@ -124,57 +114,57 @@ Partial Public Class Browser
                 If szText.Width > 320 Then
 
                     rowCount += 1
-                    foundSuperFlag = 1
+                    cutFlag = 1
 
-                    tbhPY = "   " + CStr(chapNbr)
+                    verseLabel = "   " + CStr(verseNbr)
                     If rowCount = 1 Then
                         ' ReDim Preserve sizes the array to exactly this index, so rows left over
                         ' from the previous verse are dropped as the counter restarts at 0.
-                        ReDim Preserve strArray(intRowStrArray)
-                        strArray(intRowStrArray) = strToDo
-                        intRowStrArray = intRowStrArray + 1
+                        ReDim Preserve pyRows(pyRowCount)
+                        pyRows(pyRowCount) = strToDo
+                        pyRowCount = pyRowCount + 1
                     Else
 
-                        ReDim Preserve strArray(intRowStrArray)
-                        strArray(intRowStrArray) = strToDo
-                        intRowStrArray = intRowStrArray + 1
+                        ReDim Preserve pyRows(pyRowCount)
+                        pyRows(pyRowCount) = strToDo
+                        pyRowCount = pyRowCount + 1
                     End If
 
                     ' Keeps the text after the space. For "In the beginning God" (length 20) cut
                     ' at i = 17, Mid(s, 18, 3) gives "God".
-                    strArrayPY2 = Mid(strVersePY, i + 1, Len(strVersePY) - i)
-                    strVersePY = strArrayPY2
+                    strRest = Mid(strVersePY, i + 1, Len(strVersePY) - i)
+                    strVersePY = strRest
                     ' With i at 0, the next search starts at position 1 of the shortened text.
                     i = 0
                 End If
                 grfx.Dispose()
                 sgfxFont.Dispose()
 
-                i = InStr(i + 1, strVersePY, strValue, Microsoft.VisualBasic.CompareMethod.Text)
+                i = InStr(i + 1, strVersePY, strSpace, Microsoft.VisualBasic.CompareMethod.Text)
 
             End While
 
             ' - - - - - - - - - - - - - - - - - - -  
 
-            If foundSuperFlag = 1 Then
+            If cutFlag = 1 Then
                 ' Text after the last space is never measured, so it is always appended as the
                 ' final row, whatever its width.
-                ReDim Preserve strArray(intRowStrArray)
-                strArray(intRowStrArray) = strVersePY
-                intRowStrArray = intRowStrArray + 1
+                ReDim Preserve pyRows(pyRowCount)
+                pyRows(pyRowCount) = strVersePY
+                pyRowCount = pyRowCount + 1
             Else
-                tbhPY = "   " + CStr(chapNbr)
-                ReDim Preserve strArray(intRowStrArray)
-                strArray(intRowStrArray) = strVersePY
-                intRowStrArray = intRowStrArray + 1
+                verseLabel = "   " + CStr(verseNbr)
+                ReDim Preserve pyRows(pyRowCount)
+                pyRows(pyRowCount) = strVersePY
+                pyRowCount = pyRowCount + 1
             End If
 
             '************************************************************************************
             ' Begin KJV String processing
 
-            strValue = " "
-            ' Same wrapping as the pinyin pass, filling strArrayPY with the KJV rows.
-            i = InStr(1, strKJV, strValue, Microsoft.VisualBasic.CompareMethod.Text) ' initializing the starting value is equal to 1
+            strSpace = " "
+            ' Same wrapping as the pinyin pass, filling kjvRows with the KJV rows.
+            i = InStr(1, strKJV, strSpace, Microsoft.VisualBasic.CompareMethod.Text) ' initializing the starting value is equal to 1
             strToDo = ""
             While i > 0      ' test if there are spaces, while the condition is still true
                 If i > 0 Then
@@ -193,92 +183,92 @@ Partial Public Class Browser
                 If szText.Width > 320 Then
 
                     rowCount += 1
-                    foundSuperFlag = 1
+                    cutFlag = 1
 
-                    tbhPY = "   " + CStr(chapNbr)
+                    verseLabel = "   " + CStr(verseNbr)
                     If rowCount = 1 Then
-                        ReDim Preserve strArrayPY(intRowIntArray)
-                        strArrayPY(intRowIntArray) = strToDo
-                        intRowIntArray = intRowIntArray + 1
+                        ReDim Preserve kjvRows(kjvRowCount)
+                        kjvRows(kjvRowCount) = strToDo
+                        kjvRowCount = kjvRowCount + 1
                     Else
 
-                        ReDim Preserve strArrayPY(intRowIntArray)
-                        strArrayPY(intRowIntArray) = strToDo
-                        intRowIntArray = intRowIntArray + 1
+                        ReDim Preserve kjvRows(kjvRowCount)
+                        kjvRows(kjvRowCount) = strToDo
+                        kjvRowCount = kjvRowCount + 1
                     End If
 
-                    strArrayPY2 = Mid(strKJV, i + 1, Len(strKJV) - i)
-                    strKJV = strArrayPY2
+                    strRest = Mid(strKJV, i + 1, Len(strKJV) - i)
+                    strKJV = strRest
                     i = 0
                 End If
                 grfx.Dispose()
                 sgfxFont.Dispose()
 
-                i = InStr(i + 1, strKJV, strValue, Microsoft.VisualBasic.CompareMethod.Text)
+                i = InStr(i + 1, strKJV, strSpace, Microsoft.VisualBasic.CompareMethod.Text)
 
             End While
 
             ' - - - - - - - - - - - - - - - - - - -  
 
-            If foundSuperFlag = 1 Then
-                ReDim Preserve strArrayPY(intRowIntArray)
-                strArrayPY(intRowIntArray) = strKJV
-                intRowIntArray = intRowIntArray + 1
+            If cutFlag = 1 Then
+                ReDim Preserve kjvRows(kjvRowCount)
+                kjvRows(kjvRowCount) = strKJV
+                kjvRowCount = kjvRowCount + 1
             Else
-                tbhPY = "   " + CStr(chapNbr)
-                ReDim Preserve strArrayPY(intRowIntArray)
-                strArrayPY(intRowIntArray) = strKJV
-                intRowIntArray = intRowIntArray + 1
+                verseLabel = "   " + CStr(verseNbr)
+                ReDim Preserve kjvRows(kjvRowCount)
+                kjvRows(kjvRowCount) = strKJV
+                kjvRowCount = kjvRowCount + 1
             End If
 
             ' The counts become last indexes. With 3 KJV rows and 2 pinyin rows, rows 0 and 1 show
             ' both texts and row 2 shows KJV with an empty pinyin cell.
-            intRowIntArray = intRowIntArray - 1
-            intRowStrArray = intRowStrArray - 1
+            kjvRowCount = kjvRowCount - 1
+            pyRowCount = pyRowCount - 1
 
-            If intRowIntArray >= intRowStrArray Then
+            If kjvRowCount >= pyRowCount Then
 
-                For i = 0 To intRowStrArray
+                For i = 0 To pyRowCount
                     If i = 0 Then
-                        tbhPY = "   " + CStr(chapNbr)
+                        verseLabel = "   " + CStr(verseNbr)
                         ' Cells go in column order: Verse, KJV, PinYin.
                         ListViewMakeRow( _
                                   lvwKJVCUVpy, _
-                                  tbhPY, strArrayPY(i), strArray(i))
+                                  verseLabel, kjvRows(i), pyRows(i))
 
                     Else
                         ListViewMakeRow( _
                         lvwKJVCUVpy, _
-                        "", strArrayPY(i), strArray(i))
+                        "", kjvRows(i), pyRows(i))
 
                     End If
                 Next i
 
-                For i = intRowStrArray + 1 To intRowIntArray
+                For i = pyRowCount + 1 To kjvRowCount
                     ListViewMakeRow( _
                                lvwKJVCUVpy, _
-                               "", strArrayPY(i), "")
+                               "", kjvRows(i), "")
                 Next
 
             Else
-                For i = 0 To intRowIntArray
+                For i = 0 To kjvRowCount
 
                     If i = 0 Then
-                        tbhPY = "   " + CStr(chapNbr)
+                        verseLabel = "   " + CStr(verseNbr)
                         ListViewMakeRow( _
                                   lvwKJVCUVpy, _
-                                  tbhPY, strArrayPY(i), strArray(i))
+                                  verseLabel, kjvRows(i), pyRows(i))
                     Else
                         ListViewMakeRow( _
                             lvwKJVCUVpy, _
-                            "", strArrayPY(i), strArray(i))
+                            "", kjvRows(i), pyRows(i))
                     End If
                 Next i
 
-                For i = intRowIntArray + 1 To intRowStrArray
+                For i = kjvRowCount + 1 To pyRowCount
                     ListViewMakeRow( _
                                lvwKJVCUVpy, _
-                               "", "", strArray(i))
+                               "", "", pyRows(i))
                 Next
 
             End If

@@ -12,7 +12,8 @@ Partial Public Class Browser
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' The number in each tooltip equals the button's numeric suffix, giving book order 1 to 66.
+    ''' Labels the Chinese and PinYin switches, the Find button and the window title in simplified
+    ''' characters.
     ''' </summary>
     Private Sub showSimpMenu()
 
@@ -204,30 +205,26 @@ Partial Public Class Browser
 
     Private Sub showKJV(ByVal minVerseID As String, ByVal maxVerseID As String)
 
-        Dim cmd As New OleDb.OleDbCommand()
         Dim sqlReader As OleDbDataReader
         Dim myConnection As OleDb.OleDbConnection
         Dim command As OleDb.OleDbCommand
         Dim param1 As New OleDb.OleDbParameter()
         Dim param2 As New OleDb.OleDbParameter()
-        Dim param3 As New OleDb.OleDbParameter()
 
         Dim j As Integer
         Dim chpos As Integer
-        Dim temstr As String
+        Dim strSpace As String
         Dim sqlstr As String
-        Dim verseID As String
+        Dim strCUV As String
         Dim verseID_display As String
-        Dim kjv As String
-        Dim str1 As String
-        Dim rstr As String
+        Dim strRow As String
+        Dim strKJV As String
+        Dim strPY As String
 
-        Dim enc As System.Text.Encoding = System.Text.Encoding.Unicode
-
-        temstr = " "
+        strSpace = " "
 
         Dim line As Integer = 0
-        Dim cflag As Integer = 0
+        Dim cutFlag As Integer = 0
 
         ' showKJV always clears these two mode flags, so any caller that wants the CUV or pinyin
         ' mode must set its flag after this method returns.
@@ -262,19 +259,19 @@ Partial Public Class Browser
 
         Do While (sqlReader.Read())
 
-            cflag = 0
+            cutFlag = 0
             j = 0
             line = line + 1
 
-            ' Indexes follow the SELECT list: 1 Verse, 2 VersePY, 3 KJV. Only the KJV text in str1
+            ' Indexes follow the SELECT list: 1 Verse, 2 VersePY, 3 KJV. Only the KJV text in strKJV
             ' drives the rows. GetString throws if a column holds DBNull.
-            verseID = sqlReader.GetString(1)
-            rstr = sqlReader.GetString(2)
-            str1 = sqlReader.GetString(3)
+            strCUV = sqlReader.GetString(1)
+            strPY = sqlReader.GetString(2)
+            strKJV = sqlReader.GetString(3)
 
-            temstr = " "
-            chpos = InStr(1, str1, temstr, CompareMethod.Text)
-            kjv = ""
+            strSpace = " "
+            chpos = InStr(1, strKJV, strSpace, CompareMethod.Text)
+            strRow = ""
 
             ' Each pass measures the text before the next space. Once it is wider than 680 px in
             ' 9.75pt Arial, that prefix becomes a row, including the word that crossed the limit.
@@ -283,48 +280,48 @@ Partial Public Class Browser
             Do Until chpos <= 0
 
                 If chpos > 0 Then
-                    kjv = Mid(str1, 1, chpos - 1)
+                    strRow = Mid(strKJV, 1, chpos - 1)
                 End If
 
                 Dim grfx As System.Drawing.Graphics
                 Dim sizef As New SizeF
                 Dim font1 As New Font("Arial", KJVFontSize)
                 grfx = Me.CreateGraphics()
-                sizef = grfx.MeasureString(kjv, font1)
+                sizef = grfx.MeasureString(strRow, font1)
 
                 If sizef.Width > KJVSize Then
 
                     j = j + 1
-                    cflag = 1
+                    cutFlag = 1
                     ' The shown number is the 1-based position of the verse within the queried
                     ' range, counted by line, not a value read from the row.
                     verseID_display = "   " & CStr(line)
                     If j = 1 Then
-                        ListViewMakeRow(lvwKJVCUVpy, verseID_display, kjv)
+                        ListViewMakeRow(lvwKJVCUVpy, verseID_display, strRow)
                     Else
-                        ListViewMakeRow(lvwKJVCUVpy, "", kjv)
+                        ListViewMakeRow(lvwKJVCUVpy, "", strRow)
                     End If
 
                     Dim newstring As String
-                    newstring = Mid(str1, chpos + 1, Len(str1) - chpos)
-                    str1 = newstring
+                    newstring = Mid(strKJV, chpos + 1, Len(strKJV) - chpos)
+                    strKJV = newstring
                     ' Resetting to 0 makes the next InStr start at 1 in the shortened string;
                     ' keeping the old offset would skip words of the remainder.
                     chpos = 0
                 End If
                 grfx.Dispose()
                 font1.Dispose()
-                chpos = InStr(chpos + 1, str1, temstr, CompareMethod.Text)
+                chpos = InStr(chpos + 1, strKJV, strSpace, CompareMethod.Text)
             Loop
 
-            ' cflag records whether a wrapped row already carried the verse number, so the tail
+            ' cutFlag records whether a wrapped row already carried the verse number, so the tail
             ' after the last cut goes on an unnumbered row. Text with no space, or empty text, is
             ' never split and becomes one numbered row.
-            If cflag = 1 Then
-                ListViewMakeRow(lvwKJVCUVpy, "", str1)
+            If cutFlag = 1 Then
+                ListViewMakeRow(lvwKJVCUVpy, "", strKJV)
             Else
                 verseID_display = "   " & CStr(line)
-                ListViewMakeRow(lvwKJVCUVpy, verseID_display, str1)
+                ListViewMakeRow(lvwKJVCUVpy, verseID_display, strKJV)
             End If
 
         Loop
@@ -384,34 +381,30 @@ Partial Public Class Browser
 
     Private Sub showKJV_CUV(ByVal minVerseID As String, ByVal maxVerseID As String)
 
-        Dim cmd As New OleDb.OleDbCommand()
         Dim sqlReader As OleDbDataReader
         Dim myConnection As OleDb.OleDbConnection
         Dim command As OleDb.OleDbCommand
         Dim param1 As New OleDb.OleDbParameter()
         Dim param2 As New OleDb.OleDbParameter()
-        Dim param3 As New OleDb.OleDbParameter()
 
         Dim i, m, j As Integer
         Dim chpos As Integer
-        Dim chvstring As String
+        Dim strSpace As String
         Dim sqlstr As String
-        Dim verseID As String
+        Dim cuvChunk As String
         Dim verseID_display As String
-        Dim extraStr As String
+        Dim strRow As String
 
-        Dim enc As System.Text.Encoding = System.Text.Encoding.Unicode
-
-        chvstring = " "
+        strSpace = " "
 
         Dim line As Integer = 0
-        Dim cflag As Integer = 0
+        Dim cutFlag As Integer = 0
 
         ' Both arrays live across verses, but each verse rewrites them from index 0 with ReDim
         ' Preserve, and the row loops read only up to m and k2. Only entries written for the
         ' current verse are shown.
-        Dim str2() As String = New String(0) {""}
-        Dim temCUV() As String = New String(0) {""}
+        Dim cuvRows() As String = New String(0) {""}
+        Dim kjvRows() As String = New String(0) {""}
 
         Const KJVFontSize As Single = 9.75F
         Const CUVSize As Single = 320
@@ -439,24 +432,24 @@ Partial Public Class Browser
 
         Do While (sqlReader.Read())
 
-            cflag = 0
+            cutFlag = 0
             j = 0
             m = 0
             Dim k2 As Integer = 0
 
             line = line + 1
 
-            Dim str1st As String
+            Dim strCUV As String
             ' Indexes here are shifted from showKJV because VerseS is added to the SELECT list: 1
             ' Verse, 2 VerseS, 3 VersePY, 4 KJV.
             If cfontSimpFlag = 0 Then
-                str1st = sqlReader.GetString(1) ' Traditional Chinese word
+                strCUV = sqlReader.GetString(1) ' Traditional Chinese word
             Else
-                str1st = sqlReader.GetString(2) ' Simplified Chinese word
+                strCUV = sqlReader.GetString(2) ' Simplified Chinese word
             End If
-            Dim str2nd As String = sqlReader.GetString(3) ' PinYin
-            Dim str3rd As String = sqlReader.GetString(4) ' KJV
-            verseID = ""
+            Dim strPY As String = sqlReader.GetString(3) ' PinYin
+            Dim strKJV As String = sqlReader.GetString(4) ' KJV
+            cuvChunk = ""
 
             ' The Chinese text is cut into fixed 23-character chunks, one per row. Mid$ returns ""
             ' once the start passes the end, which ends the loop with m equal to the chunk count.
@@ -464,68 +457,68 @@ Partial Public Class Browser
             ' 3.
             Do
 
-                verseID = Mid$(str1st, m * 23 + 1, 23)
-                If verseID = "" Then
+                cuvChunk = Mid$(strCUV, m * 23 + 1, 23)
+                If cuvChunk = "" Then
                     Exit Do
                 End If
-                ReDim Preserve str2(m)
-                str2(m) = verseID
+                ReDim Preserve cuvRows(m)
+                cuvRows(m) = cuvChunk
                 m += 1
 
             Loop While True
 
-            chvstring = " "
-            chpos = InStr(1, str3rd, chvstring, CompareMethod.Text)
-            extraStr = ""
+            strSpace = " "
+            chpos = InStr(1, strKJV, strSpace, CompareMethod.Text)
+            strRow = ""
 
             Do Until chpos <= 0
 
                 If chpos > 0 Then
-                    extraStr = Mid(str3rd, 1, chpos - 1)
+                    strRow = Mid(strKJV, 1, chpos - 1)
                 End If
 
                 Dim grfx As System.Drawing.Graphics
                 Dim sizef As New SizeF
                 Dim font1 As New Font("Arial", KJVFontSize)
                 grfx = Me.CreateGraphics()
-                sizef = grfx.MeasureString(extraStr, font1)
+                sizef = grfx.MeasureString(strRow, font1)
 
                 ' The paired view uses the same wrapping rule as showKJV, with a 320 px limit for
                 ' the 375 px KJV column.
                 If sizef.Width > CUVSize Then
                     j = j + 1
-                    cflag = 1
+                    cutFlag = 1
                     verseID_display = "   " & CStr(line)
                     If j = 1 Then
-                        ReDim Preserve temCUV(k2)
-                        temCUV(k2) = extraStr
+                        ReDim Preserve kjvRows(k2)
+                        kjvRows(k2) = strRow
                         k2 += 1
                     Else
-                        ReDim Preserve temCUV(k2)
-                        temCUV(k2) = extraStr
+                        ReDim Preserve kjvRows(k2)
+                        kjvRows(k2) = strRow
                         k2 += 1
                     End If
 
                     Dim newstring As String
-                    newstring = Mid(str3rd, chpos + 1, Len(str3rd) - chpos)
-                    str3rd = newstring
+                    newstring = Mid(strKJV, chpos + 1, Len(strKJV) - chpos)
+                    strKJV = newstring
                     chpos = 0
                 End If
                 grfx.Dispose()
                 font1.Dispose()
-                chpos = InStr(chpos + 1, str3rd, chvstring, CompareMethod.Text)
+                chpos = InStr(chpos + 1, strKJV, strSpace, CompareMethod.Text)
             Loop
 
-            If cflag = 1 Then
-                ReDim Preserve temCUV(k2)
-                temCUV(k2) = str3rd
+            If cutFlag = 1 Then
+                ReDim Preserve kjvRows(k2)
+                kjvRows(k2) = strKJV
                 k2 += 1
             Else
 
                 verseID_display = "   " & CStr(line)
 
-                ReDim Preserve temCUV(k2)
-                temCUV(k2) = str3rd
+                ReDim Preserve kjvRows(k2)
+                kjvRows(k2) = strKJV
                 k2 += 1
             End If
 
@@ -539,25 +532,25 @@ Partial Public Class Browser
                 For I = 0 To m
                     If I = 0 Then
                         verseID_display = "   " & CStr(line)
-                        ListViewMakeRow(lvwKJVCUVpy, verseID_display, temCUV(I), str2(I))
+                        ListViewMakeRow(lvwKJVCUVpy, verseID_display, kjvRows(I), cuvRows(I))
                     Else
-                        ListViewMakeRow(lvwKJVCUVpy, "", temCUV(I), str2(I))
+                        ListViewMakeRow(lvwKJVCUVpy, "", kjvRows(I), cuvRows(I))
                     End If
                 Next I
                 For I = m + 1 To k2
-                    ListViewMakeRow(lvwKJVCUVpy, "", temCUV(I), "")
+                    ListViewMakeRow(lvwKJVCUVpy, "", kjvRows(I), "")
                 Next I
             ElseIf k2 < m Then
                 For I = 0 To k2
                     If I = 0 Then
                         verseID_display = "   " & CStr(line)
-                        ListViewMakeRow(lvwKJVCUVpy, verseID_display, temCUV(I), str2(I))
+                        ListViewMakeRow(lvwKJVCUVpy, verseID_display, kjvRows(I), cuvRows(I))
                     Else
-                        ListViewMakeRow(lvwKJVCUVpy, "", temCUV(I), str2(I))
+                        ListViewMakeRow(lvwKJVCUVpy, "", kjvRows(I), cuvRows(I))
                     End If
                 Next I
                 For I = k2 + 1 To m
-                    ListViewMakeRow(lvwKJVCUVpy, "", "", str2(I))
+                    ListViewMakeRow(lvwKJVCUVpy, "", "", cuvRows(I))
                 Next I
             End If
 

@@ -136,7 +136,6 @@ Public Class DBTier
         Dim paramVerse As New OleDbParameter
         Dim paramVersePY As New OleDbParameter
         Dim objConn As OleDbConnection
-        Dim highBookNr As String
         Dim highVerseNr As String
         Dim VerseID As String
 
@@ -225,25 +224,25 @@ Public Class DBTier
     End Sub
 
     ''' <summary>
-    ''' ProductID is bound as an Integer key, unlike the text VerseID used elsewhere.
+    ''' The VerseID is bound here as an Integer key; the other calls bind it as text.
     ''' </summary>
-    Sub VersesDeleteItem(ByVal ProductID As Integer)
+    Sub VersesDeleteItem(ByVal VerseID As Integer)
 
         Dim cmd As New OleDbCommand
-        Dim paramProductID As New OleDbParameter
+        Dim paramVerseID As New OleDbParameter
         Dim objConn As OleDbConnection
 
         objConn = New OleDbConnection(connectionString)
         cmd.Connection = objConn
 
-        With paramProductID
-            .ParameterName = "inProductID"
+        With paramVerseID
+            .ParameterName = "inVerseID"
             .OleDbType = OleDbType.Integer
 
-            .Value = ProductID
+            .Value = VerseID
         End With
 
-        cmd.Parameters.Add(paramProductID)
+        cmd.Parameters.Add(paramVerseID)
         cmd.CommandText = "EXECUTE procVersesDeleteItem"
         objConn.Open()
         cmd.ExecuteNonQuery()
@@ -256,16 +255,10 @@ Public Class DBTier
     ''' way.
     ''' </summary>
     Sub VerseGetItem(ByVal VNbr As Integer)
-        ' first select 
-        Dim cmd As New OleDbCommand
         Dim objConn As OleDbConnection
         Dim objCommand As OleDbCommand
         Dim objDataReader As OleDbDataReader
-        Dim paramVerse As New OleDbParameter
-        Dim paramVNbr As New OleDbParameter
-        Dim paramVersePY As New OleDbParameter
         Dim strSQLSearch As String
-        Dim highBookNr As String
         Dim highVerseNr As String
         Dim VerseID As String
 
@@ -324,18 +317,10 @@ Public Class DBTier
     ''' shared strVerse and strVersePY.
     ''' </summary>
     Sub VerseIDGetItem(ByVal VerseID As String)
-        ' first select 
-        Dim cmd As New OleDbCommand
         Dim objConn As OleDbConnection
         Dim objCommand As OleDbCommand
         Dim objDataReader As OleDbDataReader
-        Dim paramVerse As New OleDbParameter
-        Dim paramKey As New OleDbParameter
-        Dim paramVersePY As New OleDbParameter
         Dim strSQLSearch As String
-        Dim IDBookNr As String
-        Dim IDChapterNr As String
-        Dim IDVerseNr As String
         Dim strVerse_ID As String
 
         strVerse_ID = VerseID

@@ -17,7 +17,7 @@ CREATE TABLE SavedQueries (
 INSERT INTO SavedQueries (Name, SQL) VALUES ('procVersesAddItem', 'INSERT INTO CUVPY (VerseID, Verse, VersePY) VALUES (@VNbr, @Verse, @VersePY)');
 INSERT INTO SavedQueries (Name, SQL) VALUES ('procUpdateVerse', 'UPDATE CUVPY SET Verse = @inVerse WHERE VerseID = @inVerseID');
 INSERT INTO SavedQueries (Name, SQL) VALUES ('procUpdateVersePY', 'UPDATE CUVPY SET VersePY = @inVersePY WHERE VerseID = @inVerseID');
-INSERT INTO SavedQueries (Name, SQL) VALUES ('procVersesDeleteItem', 'DELETE FROM CUVPY WHERE VerseID = @inProductID');
+INSERT INTO SavedQueries (Name, SQL) VALUES ('procVersesDeleteItem', 'DELETE FROM CUVPY WHERE VerseID = @inVerseID');
 
 INSERT INTO CUVPY (VerseID, Verse, VerseS, VersePY, KJV) VALUES (1001001, '起初，神創造天地。', '起初，神创造天地。', 'qi3 chu1 , shen2 chuang4 zao4 tian1 di4 . ', 'In the beginning God created the heaven and the earth.');
 INSERT INTO CUVPY (VerseID, Verse, VerseS, VersePY, KJV) VALUES (1001002, '地是空虛混沌，淵面黑暗；神的靈運行在水面上。', '地是空虚混沌，渊面黑暗；神的灵运行在水面上。', 'di4 shi4 kong1 xu1 hun4 dun4 , yuan1 mian4 hei1 an4 ; shen2 de5 ling2 yun4 xing2 zai4 shui3 mian4 shang4 . ', 'And the earth was without form, and void; and darkness was upon the face of the deep. And the Spirit of God moved upon the face of the waters.');

@@ -11,8 +11,6 @@ Partial Public Class Browser
     ''' </summary>
     Private Sub showHtm(ByVal minVerseID As String, ByVal maxVerseID As String)
 
-        Dim oCommandText As New OleDbCommand
-        Dim oParamVerse As New OleDbParameter
         Dim oParamMinVerseID As New OleDbParameter
         Dim oParamMaxVerseID As New OleDbParameter
         Dim gbkEncoding As Encoding = Encoding.Unicode
@@ -21,7 +19,6 @@ Partial Public Class Browser
         ' written and shown with whatever rows succeeded.
         On Error Resume Next
         Dim colsStr As String = " "
-        Dim rowsMax As Integer = 0
         Dim rowsValue As String = "0"
 
         Dim strSQL As String
@@ -43,8 +40,8 @@ Partial Public Class Browser
 
         Dim oConnectionText As New OleDbConnection(DBTier.connectionString)
 
-        Dim sResult As String = "<html>"
-        Dim Str As String = "<head>"
+        Dim strHtmlBegin As String = "<html>"
+        Dim strHeadBegin As String = "<head>"
         Dim strMetaUnicode As String = "<meta http-equiv=Content-Type content=text/html; charset=UTF-8>"
 
         Dim strTableBegin As String = "<table border='0' cellspacing='3' cellpadding='0'><tr align=center class='py'>"
@@ -80,8 +77,8 @@ Partial Public Class Browser
         oCommand.Connection = oConnectionText
         oDataReaderText = oCommand.ExecuteReader(CommandBehavior.SingleResult)
 
-        PrintLine(1, sResult)
-        PrintLine(1, Str)
+        PrintLine(1, strHtmlBegin)
+        PrintLine(1, strHeadBegin)
         PrintLine(1, strMetaUnicode)
 
         Dim jNum As Integer
@@ -91,7 +88,6 @@ Partial Public Class Browser
         Dim strRemark() As String
 
         Dim posVerse As Integer
-        Dim maxVerse As Integer
 
         Dim kNum As Integer
         Dim lNum As Integer
@@ -124,8 +120,6 @@ Partial Public Class Browser
         Dim pysx As String
 
         Dim iUnicode As UInt32
-        Dim nByteBegin As Integer
-        Dim rowSpanNum As Integer
 
         ' Each record yields its own table.
         While oDataReaderText IsNot Nothing AndAlso oDataReaderText.Read()
@@ -220,8 +214,6 @@ Partial Public Class Browser
                     sFindStr = "("
                     lNum = InStr(1, strRemark(m_oVerseID), sFindStr, CompareMethod.Text)
                     If lNum = 0 Then
-                        maxVerse = Len(strRemark(m_oVerseID))
-
                         iArrayEnd = iArrayEnd + 1
                         ReDim Preserve iPosEnd(iArrayEnd)
                         iPosEnd(iArrayEnd) = CInt(CDbl(rowsValue) + 1)
@@ -233,8 +225,6 @@ Partial Public Class Browser
                     sFindStr = ")"
                     mNum = InStr(1, strRemark(m_oVerseID), sFindStr, CompareMethod.Text)
                     If mNum = 0 Then
-                        maxVerse = Len(strRemark(m_oVerseID))
-
                         iArrayEnd = iArrayEnd + 1
                         ReDim Preserve iPosEnd(iArrayEnd)
                         iPosEnd(iArrayEnd) = CInt(CDbl(rowsValue) + 1)
@@ -251,8 +241,6 @@ Partial Public Class Browser
                     nTemp = InStr(1, strRemark(m_oVerseID), sFindStr, CompareMethod.Text)
 
                     If kNum = 0 And nTemp = 0 Then
-                        maxVerse = Len(strRemark(m_oVerseID))
-
                         iArrayEnd = iArrayEnd + 1
                         ReDim Preserve iPosEnd(iArrayEnd)
                         iPosEnd(iArrayEnd) = CInt(CDbl(rowsValue) + 1)
@@ -269,8 +257,6 @@ Partial Public Class Browser
                     nTemp = InStr(1, strRemark(m_oVerseID), sFindStr, CompareMethod.Text)
 
                     If kNum = 0 And nTemp = 0 Then
-                        maxVerse = Len(strRemark(m_oVerseID))
-
                         iArrayEnd = iArrayEnd + 1
                         ReDim Preserve iPosEnd(iArrayEnd)
                         iPosEnd(iArrayEnd) = CInt(CDbl(rowsValue) + 1)
@@ -287,8 +273,6 @@ Partial Public Class Browser
                     nTemp = InStr(1, strRemark(m_oVerseID), sFindStr, CompareMethod.Text)
 
                     If kNum = 0 And nTemp = 0 Then
-                        maxVerse = Len(strRemark(m_oVerseID))
-
                         iArrayEnd = iArrayEnd + 1
                         ReDim Preserve iPosEnd(iArrayEnd)
                         iPosEnd(iArrayEnd) = CInt(CDbl(rowsValue) + 1)
@@ -496,8 +480,6 @@ Partial Public Class Browser
                         PrintLine(1, strTdBegin5)
 
                         Dim bGTextHaveUnicode2 As Byte() = gbkEncoding.GetBytes(sVerseArray)
-                        nByteBegin = (colnum * jNum - 1) * 2
-                        rowSpanNum = (colnum * jNum - 1) * 2 + colnum * 2 - 1
                         For i = (colnum * jNum - 1) * 2 To (colnum * jNum - 1) * 2 + colnum * 2 - 1 Step 2
                             iUnicode = bGTextHaveUnicode2(i + 1) * 256 + bGTextHaveUnicode2(i)
                             pysx = strTdBegin4 & strZHFontStyle & "&#" & iUnicode & ";" & strFontEnd & strTdEnd4
@@ -615,7 +597,6 @@ Partial Public Class Browser
 
             PrintLine(1, strTrEnd2)
             PrintLine(1, strTableEnd)
-            rowsMax = rowsMax + 1
         End While
 
         PrintLine(1, strHeadEnd)

@@ -11,47 +11,34 @@ Partial Public Class Browser
     ''' </summary>
     Private Sub showHtmNOpy(ByVal minVerseID As String, ByVal maxVerseID As String)
 
-        Dim cmd As New OleDbCommand
-        Dim chidx As Integer
         Dim mySQLstr As String
         Dim Connection As OleDbConnection
-        Dim vct As Integer
+        Dim charCount As Integer
         Dim Command As OleDbCommand
         Dim DataReader As OleDbDataReader
 
-        Dim chkstr As String
+        Dim strVerse As String
         Dim path As String
 
-        Dim shortSC As OleDbParameter = New OleDbParameter()
-        Dim chineseSC As OleDbParameter = New OleDbParameter()
-        Dim simplifiedChinese As OleDbParameter = New OleDbParameter()
+        Dim byteIndex As Integer
 
-        Dim tempi As Integer
+        Dim strHeadBegin As String
+        Dim strMetaUnicode As String
+        Dim strHtmlBegin As String
+        Dim strBodyBegin As String
+        Dim strTableBegin As String
+        Dim strTrBegin As String
+        Dim strNumberTdBegin As String
+        Dim strVerseTdBegin As String
+        Dim strBlank As String
+        Dim strZHFontStyle As String
+        Dim strFontEnd As String
+        Dim strHeadEnd As String
+        Dim strTrEnd As String
+        Dim strTableEnd As String
 
-        Dim hStr As String
-        Dim thStr As String
-        Dim htmz As String
-        Dim bodyz As String
-        Dim tablez As String
-        Dim trz As String
-        Dim tdz As String
-        Dim tdz2 As String
-        Dim thadZ As String
-        Dim tdladZ As String
-        Dim enLzd As String
-        Dim enZ As String
-        Dim enRZd As String
-        Dim tderzd As String
-        Dim teshipzd As String
-        Dim tshipzd As String
-        Dim ttrzd As String
-        Dim tablezd As String
-        Dim tdladzd As String
-
-        Dim tdRzd As String
-
-        Dim bodyzd As String
-        Dim hzd As String
+        Dim strBodyEnd As String
+        Dim strHtmlEnd As String
         Dim encodingType As System.Text.Encoding
 
 
@@ -63,14 +50,10 @@ Partial Public Class Browser
         ' From here on a failing statement is skipped and execution continues, so a database or
         ' file error can leave a partial or stale page that is still loaded into the browser.
         On Error Resume Next
-        Dim enccc As String = ""
-        thadZ = " "
+        Dim strEncoded As String = ""
 
-        Dim nextVerseID As String
         Dim k As UInteger
-        Dim noKJV As Integer = 0
-
-        nextVerseID = 0
+        Dim verseNbr As Integer = 0
 
         ' Flag 0 reads column Verse, any other value reads VerseS. btnCFont_Click keeps this flag
         ' in step with the button caption.
@@ -93,33 +76,27 @@ Partial Public Class Browser
         Connection = New OleDbConnection(DBTier.connectionString)
 
 
-        htmz = "<html>"
-        hStr = "<head>"
-        thStr = "<meta http-equiv=Content-Type content=text/html; charset=UTF-8>"
-        teshipzd = "</head>"
-        bodyz = "<body>"
-        tablez = "<table width='100%' border='0'>"
-        trz = "<tr>"
-        tdz = "<td width='6%' valign='top'><div align='center'><font color='maroon'>"
-        tdz2 = "<br></font></div></td>"
+        strHtmlBegin = "<html>"
+        strHeadBegin = "<head>"
+        strMetaUnicode = "<meta http-equiv=Content-Type content=text/html; charset=UTF-8>"
+        strHeadEnd = "</head>"
+        strBodyBegin = "<body>"
+        strTableBegin = "<table width='100%' border='0'>"
+        strTrBegin = "<tr>"
+        strNumberTdBegin = "<td width='6%' valign='top'><div align='center'><font color='maroon'>"
 
-        enLzd = ""
+        strBlank = ""
 
-        tdladZ = "<td width='94%'>"
+        strVerseTdBegin = "<td width='94%'>"
 
-        enZ = "<font size=4 face='MingLiU'>"
-        enRZd = "</font>"
+        strZHFontStyle = "<font size=4 face='MingLiU'>"
+        strFontEnd = "</font>"
 
-        tshipzd = "</tr>"
+        strTrEnd = "</tr>"
 
-        ttrzd = "</tr>"
-        tderzd = "<tr align=""center"" class='wd'>"
-        tablezd = "</table>"
-        tdRzd = "<td>"
-        tdladzd = "</td>"
-        bodyzd = "</body>"
-        hzd = "</html>"
-        chidx = 30
+        strTableEnd = "</table>"
+        strBodyEnd = "</body>"
+        strHtmlEnd = "</html>"
         ' The same file name is reused on every render, so each chapter overwrites the previous
         ' page.
         path = tempPathString & "neargod.htm"
@@ -138,67 +115,66 @@ Partial Public Class Browser
         DataReader = Command.ExecuteReader(CommandBehavior.SingleResult)
 
 
-        PrintLine(1, htmz)
-        PrintLine(1, hStr)
-        PrintLine(1, thStr)
+        PrintLine(1, strHtmlBegin)
+        PrintLine(1, strHeadBegin)
+        PrintLine(1, strMetaUnicode)
 
-        PrintLine(1, teshipzd)
+        PrintLine(1, strHeadEnd)
 
 
 
         ' An empty range writes only the head and closing tags, giving a blank page.
         While DataReader IsNot Nothing AndAlso DataReader.Read() = True
 
-            enccc = ""
+            strEncoded = ""
             ' The number shown beside each verse is this 1-based row counter, not the VerseID. It
             ' matches the verse number only when the range starts at the first verse.
-            noKJV = noKJV + 1
-            chkstr = DataReader.GetString(1)
+            verseNbr = verseNbr + 1
+            strVerse = DataReader.GetString(1)
 
             Dim bytes() As Byte
 
-            bytes = encodingType.GetBytes(chkstr)
+            bytes = encodingType.GetBytes(strVerse)
 
-            ' Len counts UTF-16 code units, so the byte array holds exactly vct * 2 bytes. An
+            ' Len counts UTF-16 code units, so the byte array holds exactly charCount * 2 bytes. An
             ' empty verse skips the loop and writes an empty cell.
-            vct = Len(chkstr)
+            charCount = Len(strVerse)
 
             ' Every character, ASCII included, becomes a numeric reference. The written text is
             ' therefore pure ASCII and displays the same whatever encoding the file is saved or
             ' read in.
-            For tempi = 0 To (vct * 2) - 1 Step 2
+            For byteIndex = 0 To (charCount * 2) - 1 Step 2
 
                 ' Rebuilds the 16-bit code unit from its byte pair. Example: 中 is stored as bytes
                 ' 0x2D, 0x4E, so k = 0x4E * 256 + 0x2D = 20013, written as "&#20013;". k never
                 ' exceeds 65535.
-                k = (bytes(tempi + 1) * 256) + bytes(tempi)
+                k = (bytes(byteIndex + 1) * 256) + bytes(byteIndex)
 
-                enccc = enccc & "&#" & k & ";"
+                strEncoded = strEncoded & "&#" & k & ";"
 
             Next
 
-            chkstr = enccc
+            strVerse = strEncoded
 
-            PrintLine(1, bodyz)
-            PrintLine(1, tablez)
-            PrintLine(1, trz)
-            PrintLine(1, tdz)
-            PrintLine(1, noKJV)
-            tdz2 = "</span></sup></p></td><td valign=top class='Normal'> <p><style='font-size:12pt;'>"
-            PrintLine(1, enLzd)
+            PrintLine(1, strBodyBegin)
+            PrintLine(1, strTableBegin)
+            PrintLine(1, strTrBegin)
+            PrintLine(1, strNumberTdBegin)
+            PrintLine(1, verseNbr)
+            PrintLine(1, strBlank)
 
-            PrintLine(1, tdladZ)
-            PrintLine(1, enZ)
-            PrintLine(1, chkstr)
-            PrintLine(1, enRZd)
-            PrintLine(1, tshipzd)
+            PrintLine(1, strVerseTdBegin)
+            PrintLine(1, strZHFontStyle)
+            PrintLine(1, strVerse)
+            PrintLine(1, strFontEnd)
+            PrintLine(1, strTrEnd)
 
 
         End While
 
-        PrintLine(1, tablezd)
-        PrintLine(1, bodyzd)
-        PrintLine(1, hzd)
+        PrintLine(1, strTableEnd)
+        PrintLine(1, strBodyEnd)
+        PrintLine(1, strHtmlEnd)
 
         FileClose(1)
 

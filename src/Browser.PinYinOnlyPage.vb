@@ -9,8 +9,6 @@ Partial Public Class Browser
     Private Sub showHtmOnlyPY(ByVal minVerseID As String, ByVal maxVerseID As String)
         Dim varLetterHeader As String
         Dim varCheck As String
-        Dim dbCmd As New System.Data.OleDb.OleDbCommand
-        Dim Count As Integer
         Dim varVerse As String
 
         Dim LCount As Integer
@@ -26,9 +24,6 @@ Partial Public Class Browser
         Dim varPOS As Integer
         Dim varLabelNum As Integer
 
-        Dim varParameterID As New System.Data.OleDb.OleDbParameter
-        Dim varParameterID2 As New System.Data.OleDb.OleDbParameter
-        Dim varParameterID3 As New System.Data.OleDb.OleDbParameter
 
 
         Dim varChar1, varChar2 As String
@@ -43,22 +38,17 @@ Partial Public Class Browser
         Dim varPYCount As Integer
 
         Dim varTotalPYLine As String
-        Dim varShowLength As Integer
         Dim pi As Integer
         Dim kk As Integer
 
         Dim varCharLine As String
         Dim varPYAjust As String
-        Dim objEncoding As System.Text.Encoding
-        objEncoding = System.Text.Encoding.Unicode()
         ' Any run-time error from here on is skipped and the next statement runs. A bad index, Asc
         ' of an empty token or a failed query therefore does not stop the method, and whatever was
         ' written so far is still closed and opened in the browser.
         On Error Resume Next
 
         varSearch = " "
-
-        Count = 0
 
         ' This counts verses on this page from 1. It is not the VerseID.
         varVerse = 0
@@ -84,14 +74,8 @@ Partial Public Class Browser
         Dim varLetterCharactorStart As String = "<td><font size=3 face=""Tahoma""><img src='"
         Dim varLetterCharactorEnd As String = ".gif'><br>"
         Dim varLetterCharactorEndEnd As String = "</font></td>"
-        Dim varLetterBreakStart As String = "<td><font size=2><br>"
         Dim varLetterBreakEnd As String = "</tr>"
-        Dim varLetterTableTR As String = "<tr align=""center"" class='wd'>"
-        Dim varFontStart As String = "<font size=3 face=""MingLiU"">"
-        Dim varFontEnd As String = "</font>"
         Dim varLetterTableEnd As String = "</table>"
-        Dim varLetterTableTDStart As String = "<td>"
-        Dim varLetterTableTDEnd As String = "</td>"
         Dim varLetterEnd As String = "</head>"
         Dim varLetterEndEnd As String = "</html>"
 
@@ -212,7 +196,6 @@ Partial Public Class Browser
                     varChar1 = "("
                     varLength = InStr(1, PYBindingString(varNumCount), varChar1, CompareMethod.Text)
                     If varLength = 0 Then
-                        varShowLength = Len(PYBindingString(varNumCount))
                         varPYOrgChar = varPYOrgChar + 1                            '拼音的數目
                         ReDim Preserve varLabelArray(varPYOrgChar)
                         varLabelArray(varPYOrgChar) = varVerse + 1
@@ -223,7 +206,6 @@ Partial Public Class Browser
                     varChar1 = ")"
                     varLength = InStr(1, PYBindingString(varNumCount), varChar1, CompareMethod.Text)
                     If varLength = 0 Then
-                        varShowLength = Len(PYBindingString(varNumCount))
                         varPYOrgChar = varPYOrgChar + 1                            '拼音的數目
                         ReDim Preserve varLabelArray(varPYOrgChar)
                         varLabelArray(varPYOrgChar) = varVerse + 1
@@ -236,7 +218,6 @@ Partial Public Class Browser
                     varChar1 = "."
                     varLength = InStr(1, PYBindingString(varNumCount), varChar1, CompareMethod.Text)
                     If varStart = 0 And varLength = 0 Then
-                        varShowLength = Len(PYBindingString(varNumCount))
                         varPYOrgChar = varPYOrgChar + 1                            '拼音的數目
                         ReDim Preserve varLabelArray(varPYOrgChar)
                         varLabelArray(varPYOrgChar) = varVerse + 1
@@ -248,7 +229,6 @@ Partial Public Class Browser
                     varChar1 = "."
                     varLength = InStr(1, PYBindingString(varNumCount), varChar1, CompareMethod.Text)
                     If varStart = 0 And varLength = 0 Then
-                        varShowLength = Len(PYBindingString(varNumCount))
                         varPYOrgChar = varPYOrgChar + 1                            '拼音的數目
                         ReDim Preserve varLabelArray(varPYOrgChar)
                         varLabelArray(varPYOrgChar) = varVerse + 1
@@ -260,7 +240,6 @@ Partial Public Class Browser
                     varChar1 = "."
                     varLength = InStr(1, PYBindingString(varNumCount), varChar1, CompareMethod.Text)
                     If varStart = 0 And varLength = 0 Then
-                        varShowLength = Len(PYBindingString(varNumCount))
                         varPYOrgChar = varPYOrgChar + 1                            '拼音的數目
                         ReDim Preserve varLabelArray(varPYOrgChar)
                         varLabelArray(varPYOrgChar) = varVerse + 1
@@ -481,7 +460,6 @@ Partial Public Class Browser
             PrintLine(1, varLetterBreakEnd) 'Tag B
             PrintLine(1, varLetterTableEnd) 'Tag B
 
-            Count = Count + 1
         Loop
 
         PrintLine(1, varLetterEnd) 'Tag 1

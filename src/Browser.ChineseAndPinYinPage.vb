@@ -13,7 +13,7 @@ Partial Public Class Browser
 
         Dim oParamMinVerseID As New OleDbParameter
         Dim oParamMaxVerseID As New OleDbParameter
-        Dim gbkEncoding As Encoding = Encoding.Unicode
+        Dim unicodeEncoding As Encoding = Encoding.Unicode
 
         ' From here on, a run-time error skips only the failing statement, so the page is still
         ' written and shown with whatever rows succeeded.
@@ -106,7 +106,7 @@ Partial Public Class Browser
         Dim iPosST As Integer
         Dim i As Integer
         Dim j As Integer
-        Dim m_oVerseID As Integer
+        Dim charIndex As Integer
 
         Dim iPosEnd() As Integer
         Dim iArrayEnd As Integer
@@ -209,10 +209,10 @@ Partial Public Class Browser
             ' aligned syllable lacks the matching punctuation. It records the next row number in
             ' iPosEnd. iArrayEnd is not reset per verse, so entries build up across the whole
             ' range.
-            For m_oVerseID = 1 To iPosST
-                If strArray1(m_oVerseID) = "〔" Then
+            For charIndex = 1 To iPosST
+                If strArray1(charIndex) = "〔" Then
                     sFindStr = "("
-                    lNum = InStr(1, strRemark(m_oVerseID), sFindStr, CompareMethod.Text)
+                    lNum = InStr(1, strRemark(charIndex), sFindStr, CompareMethod.Text)
                     If lNum = 0 Then
                         iArrayEnd = iArrayEnd + 1
                         ReDim Preserve iPosEnd(iArrayEnd)
@@ -221,9 +221,9 @@ Partial Public Class Browser
                         Exit For
                     End If
 
-                ElseIf strArray1(m_oVerseID) = "〕" Then
+                ElseIf strArray1(charIndex) = "〕" Then
                     sFindStr = ")"
-                    mNum = InStr(1, strRemark(m_oVerseID), sFindStr, CompareMethod.Text)
+                    mNum = InStr(1, strRemark(charIndex), sFindStr, CompareMethod.Text)
                     If mNum = 0 Then
                         iArrayEnd = iArrayEnd + 1
                         ReDim Preserve iPosEnd(iArrayEnd)
@@ -232,13 +232,13 @@ Partial Public Class Browser
                         Exit For
                     End If
 
-                ElseIf strArray1(m_oVerseID) = "、" Then
+                ElseIf strArray1(charIndex) = "、" Then
 
                     sFindStr = ","
-                    kNum = InStr(1, strRemark(m_oVerseID), sFindStr, CompareMethod.Text)
+                    kNum = InStr(1, strRemark(charIndex), sFindStr, CompareMethod.Text)
 
                     sFindStr = "."
-                    nTemp = InStr(1, strRemark(m_oVerseID), sFindStr, CompareMethod.Text)
+                    nTemp = InStr(1, strRemark(charIndex), sFindStr, CompareMethod.Text)
 
                     If kNum = 0 And nTemp = 0 Then
                         iArrayEnd = iArrayEnd + 1
@@ -248,13 +248,13 @@ Partial Public Class Browser
                         Exit For
                     End If
 
-                ElseIf strArray1(m_oVerseID) = "。" Then
+                ElseIf strArray1(charIndex) = "。" Then
 
                     sFindStr = ","
-                    kNum = InStr(1, strRemark(m_oVerseID), sFindStr, CompareMethod.Text)
+                    kNum = InStr(1, strRemark(charIndex), sFindStr, CompareMethod.Text)
 
                     sFindStr = "."
-                    nTemp = InStr(1, strRemark(m_oVerseID), sFindStr, CompareMethod.Text)
+                    nTemp = InStr(1, strRemark(charIndex), sFindStr, CompareMethod.Text)
 
                     If kNum = 0 And nTemp = 0 Then
                         iArrayEnd = iArrayEnd + 1
@@ -264,13 +264,13 @@ Partial Public Class Browser
                         Exit For
                     End If
 
-                ElseIf strArray1(m_oVerseID) = "‧" Then
+                ElseIf strArray1(charIndex) = "‧" Then
 
                     sFindStr = ","
-                    kNum = InStr(1, strRemark(m_oVerseID), sFindStr, CompareMethod.Text)
+                    kNum = InStr(1, strRemark(charIndex), sFindStr, CompareMethod.Text)
 
                     sFindStr = "."
-                    nTemp = InStr(1, strRemark(m_oVerseID), sFindStr, CompareMethod.Text)
+                    nTemp = InStr(1, strRemark(charIndex), sFindStr, CompareMethod.Text)
 
                     If kNum = 0 And nTemp = 0 Then
                         iArrayEnd = iArrayEnd + 1
@@ -365,7 +365,7 @@ Partial Public Class Browser
                 pysx = strTdBegin4 & rowsValue & strTdEnd4
                 PrintLine(1, pysx)
 
-                Dim bGTextHaveUnicode As Byte() = gbkEncoding.GetBytes(sVerseArray)
+                Dim bGTextHaveUnicode As Byte() = unicodeEncoding.GetBytes(sVerseArray)
                 For i = 0 To iPosST * 2 - 1 Step 2
                     ' Encoding.Unicode gives two bytes per character, low byte first, so each pair
                     ' is joined as high * 256 + low and written as a numeric character reference.
@@ -421,7 +421,7 @@ Partial Public Class Browser
                 pysx = strTdBegin4 & rowsValue & strTdEnd4
                 PrintLine(1, pysx)
 
-                Dim bGTextHaveUnicode As Byte() = gbkEncoding.GetBytes(sVerseArray)
+                Dim bGTextHaveUnicode As Byte() = unicodeEncoding.GetBytes(sVerseArray)
                 For i = 0 To (colnum - 1) * 2 - 1 Step 2
                     iUnicode = bGTextHaveUnicode(i + 1) * 256 + bGTextHaveUnicode(i)
                     pysx = strTdBegin4 & strZHFontStyle & "&#" & iUnicode & ";" & strFontEnd & strTdEnd4
@@ -479,7 +479,7 @@ Partial Public Class Browser
 
                         PrintLine(1, strTdBegin5)
 
-                        Dim bGTextHaveUnicode2 As Byte() = gbkEncoding.GetBytes(sVerseArray)
+                        Dim bGTextHaveUnicode2 As Byte() = unicodeEncoding.GetBytes(sVerseArray)
                         For i = (colnum * jNum - 1) * 2 To (colnum * jNum - 1) * 2 + colnum * 2 - 1 Step 2
                             iUnicode = bGTextHaveUnicode2(i + 1) * 256 + bGTextHaveUnicode2(i)
                             pysx = strTdBegin4 & strZHFontStyle & "&#" & iUnicode & ";" & strFontEnd & strTdEnd4
@@ -533,7 +533,7 @@ Partial Public Class Browser
 
                     PrintLine(1, strTdBegin5)
 
-                    Dim bGTextHaveUnicode3 As Byte() = gbkEncoding.GetBytes(sVerseArray)
+                    Dim bGTextHaveUnicode3 As Byte() = unicodeEncoding.GetBytes(sVerseArray)
                     For i = (colnum * nRecordNum - 1) * 2 To iPosST * 2 - 1 Step 2
                         iUnicode = bGTextHaveUnicode3(i + 1) * 256 + bGTextHaveUnicode3(i)
                         pysx = strTdBegin4 & strZHFontStyle & "&#" & iUnicode & ";" & strFontEnd & strTdEnd4
@@ -584,7 +584,7 @@ Partial Public Class Browser
 
                     PrintLine(1, strTdBegin5)
 
-                    Dim bGTextHaveUnicode4 As Byte() = gbkEncoding.GetBytes(sVerseArray)
+                    Dim bGTextHaveUnicode4 As Byte() = unicodeEncoding.GetBytes(sVerseArray)
                     For i = (colnum - 1) * 2 To iPosST * 2 - 1 Step 2
                         iUnicode = bGTextHaveUnicode4(i + 1) * 256 + bGTextHaveUnicode4(i)
                         pysx = strTdBegin4 & strZHFontStyle & "&#" & iUnicode & ";" & strFontEnd & strTdEnd4

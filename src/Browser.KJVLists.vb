@@ -12,8 +12,7 @@ Partial Public Class Browser
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Labels the Chinese and PinYin switches, the Find button and the window title in simplified
-    ''' characters.
+    ''' The number in each tooltip equals the button's numeric suffix, giving book order 1 to 66.
     ''' </summary>
     Private Sub showSimpMenu()
 

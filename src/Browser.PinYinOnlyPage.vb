@@ -1,10 +1,6 @@
 Partial Public Class Browser
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
-#End Region
-
     ' 讀取拼音並顯示
     Private Sub showHtmOnlyPY(ByVal minVerseID As String, ByVal maxVerseID As String)
         Dim varLetterHeader As String

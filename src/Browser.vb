@@ -29,7 +29,7 @@ Partial Class Browser
     Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
     ''' <summary>
-    ''' The form's verse text is presumably shown in this ListView. Code that fills it runs only
+    ''' The chapter's verses are listed here while the KJV is on. Code that fills it runs only
     ''' after InitializeComponent has created it.
     ''' </summary>
     Friend WithEvents lvwKJVCUVpy As System.Windows.Forms.ListView

@@ -260,7 +260,6 @@ Partial Public Class Browser
     Private Sub Browser_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
 
         Dim chapter As Integer
-        Dim ndx As Integer
 
         If e.Button = Windows.Forms.MouseButtons.Right Then
 
@@ -269,8 +268,7 @@ Partial Public Class Browser
             BookMarks.Show()
             Dim firstVerseID As String
 
-            ' ndx is never assigned, so this always reads entry 1.
-            firstVerseID = DBTier.gstrVerseID(ndx + 1)
+            firstVerseID = DBTier.gstrVerseID(1)
 
             ' Entries are the book number followed by a 3-digit chapter and a 3-digit verse.
             ' Example: "1001002" gives book "1", chapter "001", verse "002". Everything before the
@@ -299,9 +297,6 @@ Partial Public Class Browser
         foundList.Close()
         foundList.Dispose()
         DBTier.seekMatchFlag = 0
-        Dim alphabet As String
-
-        alphabet = ""
 
         If e.KeyChar = ChrW(Keys.Enter) Then
             ' Both fields take part in one search. It runs only if at least one of them is

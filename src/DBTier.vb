@@ -321,13 +321,11 @@ Public Class DBTier
         Dim objCommand As OleDbCommand
         Dim objDataReader As OleDbDataReader
         Dim strSQLSearch As String
-        Dim strVerse_ID As String
 
-        strVerse_ID = VerseID
         strSQLSearch = "SELECT VerseID, Verse, VersePY FROM CUVPY WHERE VerseID= ?"
 
         objCommand = New OleDbCommand(strSQLSearch)
-        objCommand.Parameters.AddWithValue("VerseID", If(strVerse_ID, ""))
+        objCommand.Parameters.AddWithValue("VerseID", If(VerseID, ""))
         objConn = New OleDbConnection(connectionString)
 
         Try

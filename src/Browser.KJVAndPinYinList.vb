@@ -1,6 +1,5 @@
 Imports System.Drawing.Drawing2D
 Imports System.Data.OleDb
-Imports System.Text
 
 
 Partial Public Class Browser
